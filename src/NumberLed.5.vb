@@ -16,7 +16,7 @@ Partial Public Class NumberLed
     ''' if nAlpha is a character it knows or 0 if not. With nFlag False every segment the pattern
     ''' names is painted, lit ones in nOnColor and the rest in m_LedOffColor. With nFlag True only
     ''' the lit segments are painted, so unlit segments keep whatever is already on g. Any m_LedType
-    ''' other than SixteenSegment takes the seven-segment patterns. Those use segments 0 to 6. The
+    ''' other than Alarm (sixteen segments) takes the seven-segment patterns. Those use segments 0 to 6. The
     ''' sixteen-segment patterns use 0 to 11, m_def_OutLineWidth and 13 to 15.
     ''' </summary>
     Private Function ShowLED(ByVal g As Graphics, ByVal nLedIndex As Integer, ByVal nAlpha As String, ByVal nFlag As Boolean, ByVal nOnColor As Color) As Integer
@@ -39,7 +39,7 @@ Partial Public Class NumberLed
                 ' m_LedOffColor. With nFlag True nothing is drawn and the digit keeps what is
                 ' already on g.
                 If nFlag = False Then
-                    If m_LedType <> LedType.SixteenSegment Then
+                    If m_LedType <> NumberLed_Types.Alarm Then
                         For i = 0 To 6
                             DrawSeg(g, i, m_LedOffColor)
                         Next
@@ -58,7 +58,7 @@ Partial Public Class NumberLed
             ' On the seven-segment path "+" lights 6 and 7 and leaves 0 to 5 unlit. On sixteen
             ' segments it lights 8 to 11.
             Case "+"
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         For i = 0 To 5
                             DrawSeg(g, i, m_LedOffColor)
@@ -96,7 +96,7 @@ Partial Public Class NumberLed
             ' "-" lights 6 on seven segments, or 10 and 11 on sixteen. "=" and many letters reuse
             ' that middle pair.
             Case "-"
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         For i = 0 To 5
                             DrawSeg(g, i, m_LedOffColor)
@@ -129,7 +129,7 @@ Partial Public Class NumberLed
                 End If
             ' On seven segments "0", "O" and "o" share one pattern: 0 to 5 lit, 6 unlit.
             Case "0", "O", "o"
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         For i = 0 To 5
                             DrawSeg(g, i, nOnColor)
@@ -233,7 +233,7 @@ Partial Public Class NumberLed
             ' On seven segments "1", "I" and "i" all light 4 and 5. The Step -1 loops paint 5
             ' before 4, and that order does not change which segments end up lit.
             Case "1", "I", "i"
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         For i = 0 To 3
                             DrawSeg(g, i, m_LedOffColor)
@@ -336,7 +336,7 @@ Partial Public Class NumberLed
                 End If
             ' On seven segments "2", "Z" and "z" share 0, 2, 3, 5 and 6 lit, with 1 and 4 unlit.
             Case "2", "Z", "z"
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         DrawSeg(g, 1, m_LedOffColor)
                         DrawSeg(g, 4, m_LedOffColor)
@@ -423,7 +423,7 @@ Partial Public Class NumberLed
                 End If
             ' "3" lights 0 and 3 to 6 on seven segments, and 0, 3 to 7, 10 and 11 on sixteen.
             Case "3"
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         For i = 1 To 2
                             DrawSeg(g, i, m_LedOffColor)
@@ -474,7 +474,7 @@ Partial Public Class NumberLed
                 End If
             ' "4" lights 1 and 4 to 6 on seven segments, and 1, 5, 6, 10 and 11 on sixteen.
             Case "4"
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         DrawSeg(g, 0, m_LedOffColor)
                         DrawSeg(g, 2, m_LedOffColor)
@@ -520,7 +520,7 @@ Partial Public Class NumberLed
             ' "5", "S" and "s" share one pattern on both LED types. On sixteen segments it is 0,
             ' 1, 3, 4, 5, 7, 10 and 11.
             Case "5", "S", "s"
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         DrawSeg(g, 2, m_LedOffColor)
                         DrawSeg(g, 5, m_LedOffColor)
@@ -570,7 +570,7 @@ Partial Public Class NumberLed
             ' "6" lights 0 to 4 and 6 on seven segments. On sixteen segments it lights the "5" set
             ' plus 2.
             Case "6"
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         DrawSeg(g, 5, m_LedOffColor)
                         DrawSeg(g, 0, nOnColor)
@@ -616,7 +616,7 @@ Partial Public Class NumberLed
                 End If
             ' "7" lights 0, 4 and 5 on seven segments, and 0, 5, 6 and 7 on sixteen.
             Case "7"
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         For i = 1 To 3
                             DrawSeg(g, i, m_LedOffColor)
@@ -664,7 +664,7 @@ Partial Public Class NumberLed
             ' On the seven-segment path every segment of "8" is lit, so there is no nFlag test.
             ' Both settings paint the same seven segments.
             Case "8"
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     For i = 0 To 6
                         DrawSeg(g, i, nOnColor)
                     Next
@@ -700,7 +700,7 @@ Partial Public Class NumberLed
             ' "9" lights 0, 1 and 3 to 6 on seven segments. On sixteen it lights 0, 1, 3 to 7, 10
             ' and 11, the same set "g" uses.
             Case "9"
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         DrawSeg(g, 2, m_LedOffColor)
                         DrawSeg(g, 0, nOnColor)
@@ -751,7 +751,7 @@ Partial Public Class NumberLed
             ' "A" and "a" share a pattern on both types. On sixteen segments it is "8" without 3
             ' and 4.
             Case "A", "a" '//
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         DrawSeg(g, 0, nOnColor)
                         DrawSeg(g, 1, nOnColor)
@@ -811,7 +811,7 @@ Partial Public Class NumberLed
                 End If
             Case "B", "b" '//
                 ' On seven segments "B" and "b" share 1 to 4 and 6 lit.
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         DrawSeg(g, 0, m_LedOffColor)
                         For i = 1 To 4
@@ -893,7 +893,7 @@ Partial Public Class NumberLed
                 End If
             Case "C", "c"
                 ' On seven segments "C" and "c" share 0 to 3 lit.
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         For i = 0 To 3
                             DrawSeg(g, i, nOnColor)
@@ -966,7 +966,7 @@ Partial Public Class NumberLed
                 End If
             Case "D", "d" '//
                 ' On seven segments "D" and "d" share 2 to 6 lit.
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         DrawSeg(g, 0, m_LedOffColor)
                         DrawSeg(g, 1, m_LedOffColor)
@@ -1040,7 +1040,7 @@ Partial Public Class NumberLed
             ' "E" and "e" share one pattern on each type: 0 to 3 and 6 on seven segments, and 0 to
             ' 4, 7, 10 and 11 on sixteen.
             Case "E", "e"
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         For i = 0 To 3
                             DrawSeg(g, i, nOnColor)
@@ -1093,7 +1093,7 @@ Partial Public Class NumberLed
             ' "F" and "f" share one pattern on each type: 0, 1, 2 and 6 on seven segments, and 0,
             ' 1, 2, 7, 10 and 11 on sixteen.
             Case "F", "f"
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         DrawSeg(g, 0, nOnColor)
                         DrawSeg(g, 1, nOnColor)
@@ -1144,7 +1144,7 @@ Partial Public Class NumberLed
                 End If
             Case "G", "g"
                 ' On seven segments "G" and "g" share 0 to 4 lit.
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         DrawSeg(g, 0, nOnColor)
                         DrawSeg(g, 1, nOnColor)
@@ -1225,7 +1225,7 @@ Partial Public Class NumberLed
             ' sixteen segments "H", "h", the pair "K"/"k" and the pair "X"/"x" each get their own
             ' pattern.
             Case "H", "h", "K", "k", "X", "x" '//
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         DrawSeg(g, 0, m_LedOffColor)
                         For i = 1 To 2
@@ -1371,7 +1371,7 @@ Partial Public Class NumberLed
             ' "J" and "j" share one pattern on each type: 3 to 5 on seven segments, and 2 to 6 on
             ' sixteen.
             Case "J", "j" '//
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         DrawSeg(g, 0, m_LedOffColor)
                         DrawSeg(g, 1, m_LedOffColor)
@@ -1416,7 +1416,7 @@ Partial Public Class NumberLed
                 End If
             Case "L", "l" ''//
                 ' On seven segments "L" and "l" share 1 to 3 lit.
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         DrawSeg(g, 0, m_LedOffColor)
 
@@ -1488,7 +1488,7 @@ Partial Public Class NumberLed
             ' On seven segments "M", "m", "N" and "n" share 2, 4 and 6 lit. On sixteen segments
             ' each of the four has its own pattern.
             Case "M", "m", "N", "n"
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         DrawSeg(g, 0, m_LedOffColor)
                         DrawSeg(g, 1, m_LedOffColor)
@@ -1624,7 +1624,7 @@ Partial Public Class NumberLed
             ' "P" and "p" share one pattern on each type: 0, 1, 2, 5 and 6 on seven segments, and
             ' 0, 1, 2, 6, 7, 10 and 11 on sixteen.
             Case "P", "p" '//
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         DrawSeg(g, 0, nOnColor)
                         For i = 1 To 2
@@ -1679,7 +1679,7 @@ Partial Public Class NumberLed
                 End If
             ' "Q" and "q" share one pattern on each type. On sixteen segments it is "O" plus 13.
             Case "Q", "q" '//
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         For i = 0 To 1
                             DrawSeg(g, i, nOnColor)
@@ -1724,7 +1724,7 @@ Partial Public Class NumberLed
                 End If
             Case "R", "r"
                 ' On seven segments "R" and "r" share 2 and 6 lit.
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         DrawSeg(g, 0, m_LedOffColor)
                         DrawSeg(g, 1, m_LedOffColor)
@@ -1803,7 +1803,7 @@ Partial Public Class NumberLed
                 End If
             Case "T", "t"
                 ' On seven segments "T" and "t" share 4 to 6 lit.
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         For i = 0 To 3
                             DrawSeg(g, i, m_LedOffColor)
@@ -1883,7 +1883,7 @@ Partial Public Class NumberLed
             ' On seven segments "U", "u", "V", "v", "W" and "w" share 1 to 5 lit. On sixteen
             ' segments each letter has its own branch, so none falls through.
             Case "U", "u", "V", "v", "W", "w"
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         DrawSeg(g, 0, m_LedOffColor)
                         DrawSeg(g, 1, nOnColor)
@@ -2064,7 +2064,7 @@ Partial Public Class NumberLed
                 '
             Case "Y", "y"
                 ' On seven segments "Y" and "y" share 1 and 3 to 6 lit.
-                If m_LedType <> LedType.SixteenSegment Then
+                If m_LedType <> NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         DrawSeg(g, 0, m_LedOffColor)
                         DrawSeg(g, 1, nOnColor)
@@ -2147,7 +2147,7 @@ Partial Public Class NumberLed
             ' 13 to 15. On other types nothing is drawn but 1 is still returned. The same holds
             ' for every symbol case from here to Case Else.
             Case "*"
-                If m_LedType = LedType.SixteenSegment Then
+                If m_LedType = NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         For i = 0 To 7
                             DrawSeg(g, i, m_LedOffColor)
@@ -2174,7 +2174,7 @@ Partial Public Class NumberLed
                 End If
             ' "|" lights 8 and 9, the same set as "l".
             Case "|"
-                If m_LedType = LedType.SixteenSegment Then
+                If m_LedType = NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         For i = 0 To 7
                             DrawSeg(g, i, m_LedOffColor)
@@ -2196,7 +2196,7 @@ Partial Public Class NumberLed
                 End If
             ' "?" lights 0, 6, 7, 9 and 11.
             Case "?"
-                If m_LedType = LedType.SixteenSegment Then
+                If m_LedType = NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         DrawSeg(g, 0, nOnColor)
                         '
@@ -2224,7 +2224,7 @@ Partial Public Class NumberLed
                 End If
             ' With nFlag True, "/" lights 14 and 15.
             Case "/"
-                If m_LedType = LedType.SixteenSegment Then
+                If m_LedType = NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         DrawSeg(g, 0, nOnColor)
                         '
@@ -2244,7 +2244,7 @@ Partial Public Class NumberLed
                 End If
             ' With nFlag True, "\" lights m_def_OutLineWidth and 13.
             Case "\"
-                If m_LedType = LedType.SixteenSegment Then
+                If m_LedType = NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         DrawSeg(g, 0, nOnColor)
                         '
@@ -2263,7 +2263,7 @@ Partial Public Class NumberLed
                 End If
             ' With nFlag True, ">" lights m_def_OutLineWidth and 15.
             Case ">"
-                If m_LedType = LedType.SixteenSegment Then
+                If m_LedType = NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         DrawSeg(g, 0, nOnColor)
 
@@ -2282,7 +2282,7 @@ Partial Public Class NumberLed
                 End If
             ' With nFlag True, "<" lights 13 and 14.
             Case "<"
-                If m_LedType = LedType.SixteenSegment Then
+                If m_LedType = NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         DrawSeg(g, 0, nOnColor)
 
@@ -2301,7 +2301,7 @@ Partial Public Class NumberLed
                 End If
             ' "=" lights 3, 4, 10 and 11, which is "-" plus a lower pair.
             Case "="
-                If m_LedType = LedType.SixteenSegment Then
+                If m_LedType = NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         For i = 0 To 2
                             DrawSeg(g, i, m_LedOffColor)
@@ -2335,7 +2335,7 @@ Partial Public Class NumberLed
                 End If
             ' "(", "{" and "[" share 0 to 3 lit.
             Case "(", "{", "["
-                If m_LedType = LedType.SixteenSegment Then
+                If m_LedType = NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         For i = 0 To 3
                             DrawSeg(g, i, nOnColor)
@@ -2360,7 +2360,7 @@ Partial Public Class NumberLed
                 End If
             ' ")", "}" and "]" share 4 to 7 lit, the mirror of the opening set.
             Case ")", "}", "]"
-                If m_LedType = LedType.SixteenSegment Then
+                If m_LedType = NumberLed_Types.Alarm Then
                     If nFlag = False Then
                         For i = 0 To 3
                             DrawSeg(g, i, m_LedOffColor)

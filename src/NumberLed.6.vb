@@ -9,13 +9,6 @@ Partial Public Class NumberLed
     Inherits System.Windows.Forms.UserControl
 
 
-#Region "Non-CLS Compliant Declare"
-
-    ' Declarations and Constants:
-    Const SRCCOPY As Int32 = &HCC0020
-
-#End Region
-
 #Region "Protected Declare"
 
     Private Structure LEDSEGMENT

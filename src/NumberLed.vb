@@ -800,8 +800,7 @@ Partial Public Class NumberLed
         m_GraphicSmooth = 2
         m_Effect = 0
 
-        ' Both buffers take the control size at construction. Drawing only covers the area of
-        ' these bitmaps.
+        ' Both buffers take the control size here; OnResize makes them anew at each new size.
         m_Image = New System.Drawing.Bitmap(Me.Width, Me.Height)
         mi_StaticImage = New System.Drawing.Bitmap(Me.Width, Me.Height)
 

@@ -37,7 +37,7 @@ Partial Public Class frmPropertyPage
     Public WithEvents lblTitle1 As System.Windows.Forms.Label
     Public WithEvents lblTitle2 As System.Windows.Forms.Label
     Public WithEvents imgIcon As System.Windows.Forms.PictureBox
-    Friend WithEvents tabCST As System.Windows.Forms.TabPage
+    Friend WithEvents tabSELVENO As System.Windows.Forms.TabPage
     Friend WithEvents tabGeneral As System.Windows.Forms.TabPage
     Friend WithEvents tabBackground As System.Windows.Forms.TabPage
     Friend WithEvents tabLED As System.Windows.Forms.TabPage

@@ -111,6 +111,242 @@ Namespace Design
         Private m_CaptionInitFlag As Boolean = True
 #End Region
 
+#Region "Page values"
+
+        ''' <summary>The picture the Background page holds until OK gives it to the control.</summary>
+        Private m_BackPicture As Image
+
+        ''' <summary>
+        ''' Fills every page from defMyControl. Each combo's index is the property's value (the
+        ''' line styles start at 1, so their index is one less); an alpha box holds the alpha of
+        ''' the colour beside it; the caption fields start from a new caption's defaults.
+        ''' </summary>
+        Private Sub AllPages_InitValues()
+            m_SaveAutoRedraw = defMyControl.AutoRedraw
+            With defMyControl
+                cmbLedType.SelectedIndex = .LedType
+                cmbMode.SelectedIndex = .Mode
+                cmbAdjustMode.SelectedIndex = .AdjustMode
+                cmbPlusMinusMode.SelectedIndex = .PlusMinusMode
+                chkLeadingZeros.Checked = .LeadingZeros
+                SetUpDown(vscLedBitNum, .LEDBitNum)
+                SetUpDown(vscDecimals, .Decimals)
+                SetUpDown(vscItalicAngle, .ItalicAngle)
+                SetColor(cmdOnColor, vscOnColorAlpha, .LedOnColor)
+                SetColor(cmdOffColor, vscOffColorAlpha, .LedOffColor)
+                If (.Mode = 0) Then
+                    txtAlpha.Text = .Value.ToString()
+                Else
+                    txtAlpha.Text = .AlphaText
+                End If
+
+                cmbGraphicSmooth.SelectedIndex = .GraphicSmooth
+                cmbEffect.SelectedIndex = .Effect
+                chkBackTransparent.Checked = .BackTransparent
+                cmbBackGradientMode.SelectedIndex = .BackGradientMode
+                cmdBackFillStartColor.BackColor = .BackFillStartColor
+                cmdBackFillEndColor.BackColor = .BackFillEndColor
+                m_BackPicture = .BackPicture
+                cmbBorderMode.SelectedIndex = .BorderMode
+                cmbBorderShape.SelectedIndex = .BorderShape
+                cmbBorderGradientMode.SelectedIndex = .BorderGradientMode
+                cmbOutLineStyle.SelectedIndex = .OutLineStyle - 1
+                cmbInlineStyle.SelectedIndex = .InLineStyle - 1
+                SetUpDown(vscOutLineWidth, .OutLineWidth)
+                SetUpDown(vscBorderWidth, .BorderWidth)
+                SetUpDown(vscInLineWidth, .InLineWidth)
+                cmdBorderColor.BackColor = .BorderColor
+                cmdBorderLight.BackColor = .BorderLight
+                cmdBorderShadow.BackColor = .BorderShadow
+
+                SetUpDown(vscLedX, .LedX)
+                SetUpDown(vscLedY, .LedY)
+                SetUpDown(vscLedWidth, .LedWidth)
+                SetUpDown(vscLedHeight, .LedHeight)
+                SetUpDown(vscLedSeparation, .LedSeparation)
+                cmbDecimalShape.SelectedIndex = .DecimalShape
+                SetUpDown(vscDecimalSize, .DecimalSize)
+                SetUpDown(vscDecimalXOffset, .DecimalXOffset)
+                SetUpDown(vscDecimalYOffset, .DecimalYOffset)
+                SetUpDown(vscSegmentWidth, .SegmentWidth)
+                SetUpDown(vscSegmentSeparation, .SegmentSeparation)
+                SetUpDown(vscInSegmentWidth, .InSegmentWidth)
+
+                For Each item As CaptionItem In .Captions
+                    lstCaptionCollection.Items.Add(item)
+                Next
+            End With
+
+            Dim newItem As New CaptionItem
+            txtCaptionText.Text = newItem.Text
+            SetUpDown(vscCaptionX, newItem.X)
+            SetUpDown(vscCaptionY, newItem.Y)
+            SetUpDown(vscCaptionWidth, newItem.Width)
+            SetUpDown(vscCaptionHeight, newItem.Height)
+            SetUpDown(vscCaptionAngle, newItem.Angle)
+            cmbCaptionAlignMode.SelectedIndex = newItem.AlignMode
+            lblCaptionFontExample.Font = newItem.Font
+            SetColor(cmdCaptionColor, vscCaptionColorAlpha, newItem.Color)
+            cmbCaptionStyle.SelectedIndex = newItem.Style
+            SetUpDown(vscCaptionShadowWidth, newItem.ShadowWidth)
+            SetColor(cmdCaptionBackFillStartColor, vscCaptionBackFillStartColorAlpha, newItem.BackFillStartColor)
+            SetColor(cmdCaptionBackFillEndColor, vscCaptionBackFillEndColorAlpha, newItem.BackFillEndColor)
+            cmbCaptionBackGradientMode.SelectedIndex = newItem.BackGradientMode
+            SetUpDown(vscCaptionBackShadowWidth, newItem.BackShadowWidth)
+            SetColor(cmdCaptionBorderColor, vscCaptionBorderColorAlpha, newItem.BorderColor)
+            SetUpDown(vscCaptionBorderWidth, newItem.BorderWidth)
+            cmbCaptionBorderStyle.SelectedIndex = newItem.BorderStyle
+        End Sub
+
+        ''' <summary>The box shows nValue, held within the box's range.</summary>
+        Private Shared Sub SetUpDown(ByVal vsc As NumericUpDown, ByVal nValue As Integer)
+            vsc.Value = Math.Min(Math.Max(nValue, vsc.Minimum), vsc.Maximum)
+        End Sub
+
+        ''' <summary>The button shows the colour opaque; its alpha box holds the alpha.</summary>
+        Private Shared Sub SetColor(ByVal cmd As Button, ByVal vscAlpha As NumericUpDown, ByVal nColor As Color)
+            cmd.BackColor = Color.FromArgb(255, nColor)
+            vscAlpha.Value = nColor.A
+        End Sub
+
+        Private Shared Function GetColor(ByVal cmd As Button, ByVal vscAlpha As NumericUpDown) As Color
+            Return Color.FromArgb(CInt(vscAlpha.Value), cmd.BackColor)
+        End Function
+
+#End Region
+
+#Region "Page events"
+
+        Private Sub cmdColor_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdOnColor.Click, cmdOffColor.Click, _
+                cmdBackFillStartColor.Click, cmdBackFillEndColor.Click, cmdBorderColor.Click, cmdBorderLight.Click, cmdBorderShadow.Click, _
+                cmdCaptionColor.Click, cmdCaptionBackFillStartColor.Click, cmdCaptionBackFillEndColor.Click, cmdCaptionBorderColor.Click
+            Dim cmd As Button = DirectCast(sender, Button)
+            Using dlg As New ColorDialog
+                dlg.Color = cmd.BackColor
+                dlg.FullOpen = True
+                If (dlg.ShowDialog(Me) = DialogResult.OK) Then cmd.BackColor = dlg.Color
+            End Using
+        End Sub
+
+        Private Sub cmdBackPicture_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdBackPicture.Click
+            Using dlg As New OpenFileDialog
+                dlg.Filter = "Images|*.bmp;*.gif;*.jpg;*.jpeg;*.png;*.ico;*.emf;*.wmf|All files|*.*"
+                If (dlg.ShowDialog(Me) = DialogResult.OK) Then m_BackPicture = Image.FromFile(dlg.FileName)
+            End Using
+        End Sub
+
+        Private Sub cmdCaptionFont_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdCaptionFont.Click
+            Using dlg As New FontDialog
+                dlg.Font = lblCaptionFontExample.Font
+                If (dlg.ShowDialog(Me) = DialogResult.OK) Then lblCaptionFontExample.Font = dlg.Font
+            End Using
+        End Sub
+
+        Private Sub cmdCaptionAdd_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdCaptionAdd.Click
+            Dim item As New CaptionItem
+            item.Text = txtCaptionText.Text
+            item.X = CInt(vscCaptionX.Value)
+            item.Y = CInt(vscCaptionY.Value)
+            item.Width = CInt(vscCaptionWidth.Value)
+            item.Height = CInt(vscCaptionHeight.Value)
+            item.Angle = CInt(vscCaptionAngle.Value)
+            item.AlignMode = cmbCaptionAlignMode.SelectedIndex
+            item.Font = lblCaptionFontExample.Font
+            item.Color = GetColor(cmdCaptionColor, vscCaptionColorAlpha)
+            item.Style = cmbCaptionStyle.SelectedIndex
+            item.ShadowWidth = CInt(vscCaptionShadowWidth.Value)
+            item.BackFillStartColor = GetColor(cmdCaptionBackFillStartColor, vscCaptionBackFillStartColorAlpha)
+            item.BackFillEndColor = GetColor(cmdCaptionBackFillEndColor, vscCaptionBackFillEndColorAlpha)
+            item.BackGradientMode = cmbCaptionBackGradientMode.SelectedIndex
+            item.BackShadowWidth = CInt(vscCaptionBackShadowWidth.Value)
+            item.BorderColor = GetColor(cmdCaptionBorderColor, vscCaptionBorderColorAlpha)
+            item.BorderWidth = CInt(vscCaptionBorderWidth.Value)
+            item.BorderStyle = cmbCaptionBorderStyle.SelectedIndex
+            lstCaptionCollection.Items.Add(item)
+        End Sub
+
+        Private Sub cmdCaptionRemove_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdCaptionRemove.Click
+            If (lstCaptionCollection.SelectedIndex >= 0) Then lstCaptionCollection.Items.RemoveAt(lstCaptionCollection.SelectedIndex)
+        End Sub
+
+        ''' <summary>
+        ''' Writes every page whose init flag is set to the control with AutoRedraw off, then
+        ''' restores AutoRedraw so that the control repaints once. AdjustMode is written before the
+        ''' LED sizes and LEDBitNum before Decimals, which depend on them.
+        ''' </summary>
+        Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdOK.Click
+            With defMyControl
+                .AutoRedraw = False
+                If (m_GeneralInitFlag) Then
+                    .LedType = cmbLedType.SelectedIndex
+                    .Mode = cmbMode.SelectedIndex
+                    .AdjustMode = cmbAdjustMode.SelectedIndex
+                    .PlusMinusMode = cmbPlusMinusMode.SelectedIndex
+                    .LeadingZeros = chkLeadingZeros.Checked
+                    .LEDBitNum = CInt(vscLedBitNum.Value)
+                    .Decimals = CInt(vscDecimals.Value)
+                    .ItalicAngle = CInt(vscItalicAngle.Value)
+                    .LedOnColor = GetColor(cmdOnColor, vscOnColorAlpha)
+                    .LedOffColor = GetColor(cmdOffColor, vscOffColorAlpha)
+                    Dim dblValue As Double
+                    If (.Mode = 1) Then
+                        .AlphaText = txtAlpha.Text
+                    ElseIf (Double.TryParse(txtAlpha.Text, dblValue)) Then
+                        .Value = dblValue
+                    End If
+                End If
+                If (m_BackgroundInitFlag) Then
+                    .GraphicSmooth = cmbGraphicSmooth.SelectedIndex
+                    .Effect = cmbEffect.SelectedIndex
+                    .BackTransparent = chkBackTransparent.Checked
+                    .BackGradientMode = cmbBackGradientMode.SelectedIndex
+                    .BackFillStartColor = cmdBackFillStartColor.BackColor
+                    .BackFillEndColor = cmdBackFillEndColor.BackColor
+                    If (Not m_BackPicture Is .BackPicture) Then .BackPicture = m_BackPicture
+                    .BorderMode = cmbBorderMode.SelectedIndex
+                    .BorderShape = cmbBorderShape.SelectedIndex
+                    .BorderGradientMode = cmbBorderGradientMode.SelectedIndex
+                    .OutLineStyle = cmbOutLineStyle.SelectedIndex + 1
+                    .InLineStyle = cmbInlineStyle.SelectedIndex + 1
+                    .OutLineWidth = CInt(vscOutLineWidth.Value)
+                    .BorderWidth = CInt(vscBorderWidth.Value)
+                    .InLineWidth = CInt(vscInLineWidth.Value)
+                    .BorderColor = cmdBorderColor.BackColor
+                    .BorderLight = cmdBorderLight.BackColor
+                    .BorderShadow = cmdBorderShadow.BackColor
+                End If
+                If (m_LEDInitFlag) Then
+                    .LedX = CInt(vscLedX.Value)
+                    .LedY = CInt(vscLedY.Value)
+                    .LedWidth = CInt(vscLedWidth.Value)
+                    .LedHeight = CInt(vscLedHeight.Value)
+                    .LedSeparation = CInt(vscLedSeparation.Value)
+                    .DecimalShape = cmbDecimalShape.SelectedIndex
+                    .DecimalSize = CInt(vscDecimalSize.Value)
+                    .DecimalXOffset = CInt(vscDecimalXOffset.Value)
+                    .DecimalYOffset = CInt(vscDecimalYOffset.Value)
+                    .SegmentWidth = CInt(vscSegmentWidth.Value)
+                    .SegmentSeparation = CInt(vscSegmentSeparation.Value)
+                    .InSegmentWidth = CInt(vscInSegmentWidth.Value)
+                End If
+                If (m_CaptionInitFlag) Then
+                    .Captions.Clear()
+                    For Each item As CaptionItem In lstCaptionCollection.Items
+                        .Captions.Add(item)
+                    Next
+                End If
+                .AutoRedraw = m_SaveAutoRedraw
+            End With
+        End Sub
+
+        ''' <summary>Leaves the control as it was; a picture loaded on the page and not given to it is released.</summary>
+        Private Sub cmdCancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdCancel.Click
+            If (Not m_BackPicture Is Nothing) AndAlso (Not m_BackPicture Is defMyControl.BackPicture) Then m_BackPicture.Dispose()
+            m_BackPicture = defMyControl.BackPicture
+        End Sub
+
+#End Region
+
     End Class
 
 End Namespace
