@@ -185,7 +185,7 @@ Namespace Design
             SetUpDown(vscCaptionHeight, newItem.Height)
             SetUpDown(vscCaptionAngle, newItem.Angle)
             cmbCaptionAlignMode.SelectedIndex = newItem.AlignMode
-            lblCaptionFontExample.Font = newItem.Font
+            ShowCaptionFont(newItem.Font)
             SetColor(cmdCaptionColor, vscCaptionColorAlpha, newItem.Color)
             cmbCaptionStyle.SelectedIndex = newItem.Style
             SetUpDown(vscCaptionShadowWidth, newItem.ShadowWidth)
@@ -207,6 +207,12 @@ Namespace Design
         Private Shared Sub SetColor(ByVal cmd As Button, ByVal vscAlpha As NumericUpDown, ByVal nColor As Color)
             cmd.BackColor = Color.FromArgb(255, nColor)
             vscAlpha.Value = nColor.A
+        End Sub
+
+        ''' <summary>The caption font is kept on its example label, which names it in it.</summary>
+        Private Sub ShowCaptionFont(ByVal nFont As Font)
+            lblCaptionFontExample.Font = nFont
+            lblCaptionFontExample.Text = nFont.Name & " " & nFont.SizeInPoints.ToString() & "pt"
         End Sub
 
         Private Shared Function GetColor(ByVal cmd As Button, ByVal vscAlpha As NumericUpDown) As Color
@@ -238,7 +244,7 @@ Namespace Design
         Private Sub cmdCaptionFont_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdCaptionFont.Click
             Using dlg As New FontDialog
                 dlg.Font = lblCaptionFontExample.Font
-                If (dlg.ShowDialog(Me) = DialogResult.OK) Then lblCaptionFontExample.Font = dlg.Font
+                If (dlg.ShowDialog(Me) = DialogResult.OK) Then ShowCaptionFont(dlg.Font)
             End Using
         End Sub
 
