@@ -14,4 +14,18 @@ Public Class LicenceTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ShowAboutOpensTheAboutBoxWithItsIcon()
+        Using led As NumberLed = NewLed()
+            Dim icon As Image = Nothing
+            WhenShown("frmAbout", Sub(f)
+                                      icon = CType(f.Controls.Find("imgIcon", True)(0), PictureBox).Image
+                                      f.Close()
+                                  End Sub)
+            led.cstShowAbout()
+            Assert.NotNull(icon)
+            Assert.Equal(New Size(32, 32), icon.Size)
+        End Using
+    End Sub
+
 End Class
