@@ -1,15 +1,8 @@
 Public Class BackgroundTests
 
-    ''' <summary>
-    ''' A plain face for reading the fill: no border, and blank digits in a transparent off colour.
-    ''' </summary>
+    ''' <summary>A plain face filled from red to blue.</summary>
     Private Shared Function NewFace() As NumberLed
-        Dim led As NumberLed = NewLed()
-        led.Size = New Size(200, 100)
-        led.BorderMode = 0
-        led.Mode = 1
-        led.AlphaText = ""
-        led.LedOffColor = Color.Transparent
+        Dim led As NumberLed = Helpers.NewFace(200, 100)
         led.BackFillStartColor = Color.Red
         led.BackFillEndColor = Color.Blue
         Return led

@@ -1,15 +1,10 @@
 Public Class CaptionTests
 
-    ''' <summary>A black face with blank digits, so that only the captions show colour.</summary>
+    ''' <summary>A black face, so that only the captions show colour.</summary>
     Private Shared Function NewFace() As NumberLed
-        Dim led As NumberLed = NewLed()
-        led.Size = New Size(300, 200)
-        led.BorderMode = 0
+        Dim led As NumberLed = Helpers.NewFace(300, 200)
         led.BackGradientMode = 0
         led.BackFillStartColor = Color.Black
-        led.Mode = 1
-        led.AlphaText = ""
-        led.LedOffColor = Color.Transparent
         Return led
     End Function
 

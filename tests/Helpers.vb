@@ -13,6 +13,20 @@ Friend Module Helpers
         Return led
     End Function
 
+    ''' <summary>
+    ''' A NumberLed of the given size with no border and blank digits in a transparent off colour,
+    ''' so that only the face and what lies on it show colour.
+    ''' </summary>
+    Function NewFace(ByVal width As Integer, ByVal height As Integer) As NumberLed
+        Dim led As NumberLed = NewLed()
+        led.Size = New Size(width, height)
+        led.BorderMode = 0
+        led.Mode = 1
+        led.AlphaText = ""
+        led.LedOffColor = Color.Transparent
+        Return led
+    End Function
+
     Function DigitRect(ByVal index As Integer) As Rectangle
         Return New Rectangle(20 + 44 * index, 20, 30, 50)
     End Function
