@@ -2226,7 +2226,7 @@ Partial Public Class NumberLed
             Case "/"
                 If m_LedType = NumberLed_Types.Alarm Then
                     If nFlag = False Then
-                        DrawSeg(g, 0, nOnColor)
+                        DrawSeg(g, 0, m_LedOffColor)
                         '
                         For i = 1 To 11
                             DrawSeg(g, i, m_LedOffColor)
@@ -2246,7 +2246,7 @@ Partial Public Class NumberLed
             Case "\"
                 If m_LedType = NumberLed_Types.Alarm Then
                     If nFlag = False Then
-                        DrawSeg(g, 0, nOnColor)
+                        DrawSeg(g, 0, m_LedOffColor)
                         '
                         For i = 1 To 11
                             DrawSeg(g, i, m_LedOffColor)
@@ -2265,7 +2265,7 @@ Partial Public Class NumberLed
             Case ">"
                 If m_LedType = NumberLed_Types.Alarm Then
                     If nFlag = False Then
-                        DrawSeg(g, 0, nOnColor)
+                        DrawSeg(g, 0, m_LedOffColor)
 
                         For i = 1 To 11
                             DrawSeg(g, i, m_LedOffColor)
@@ -2284,7 +2284,7 @@ Partial Public Class NumberLed
             Case "<"
                 If m_LedType = NumberLed_Types.Alarm Then
                     If nFlag = False Then
-                        DrawSeg(g, 0, nOnColor)
+                        DrawSeg(g, 0, m_LedOffColor)
 
                         For i = 1 To 11
                             DrawSeg(g, i, m_LedOffColor)
