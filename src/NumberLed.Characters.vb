@@ -17,7 +17,7 @@ Partial Public Class NumberLed
     ''' names is painted, lit ones in nOnColor and the rest in m_LedOffColor. With nFlag True only
     ''' the lit segments are painted, so unlit segments keep whatever is already on g. Any m_LedType
     ''' other than Alarm (sixteen segments) takes the seven-segment patterns. Those use segments 0 to 6. The
-    ''' sixteen-segment patterns use 0 to 11, m_def_OutLineWidth and 13 to 15.
+    ''' sixteen-segment patterns use 0 to 15.
     ''' </summary>
     Private Function ShowLED(ByVal g As Graphics, ByVal nLedIndex As Integer, ByVal nAlpha As String, ByVal nFlag As Boolean, ByVal nOnColor As Color) As Integer
 
@@ -48,7 +48,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, i, m_LedOffColor)
                         Next
                         '
-                        DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                        DrawSeg(g, 12, m_LedOffColor)
                         '
                         For i = 13 To 15
                             DrawSeg(g, i, m_LedOffColor)
@@ -80,7 +80,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, i, nOnColor)
                         Next
 
-                        DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                        DrawSeg(g, 12, m_LedOffColor)
                         '
                         DrawSeg(g, 13, m_LedOffColor)
                         DrawSeg(g, 14, m_LedOffColor)
@@ -116,7 +116,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, i, nOnColor)
                         Next
                         '
-                        DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                        DrawSeg(g, 12, m_LedOffColor)
                         '
                         DrawSeg(g, 13, m_LedOffColor)
                         DrawSeg(g, 14, m_LedOffColor)
@@ -157,7 +157,7 @@ Partial Public Class NumberLed
                                 DrawSeg(g, i, m_LedOffColor)
                             Next
                             '
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             '
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
@@ -188,7 +188,7 @@ Partial Public Class NumberLed
                                 DrawSeg(g, i, nOnColor)
                             Next
                             '
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             '
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
@@ -215,7 +215,7 @@ Partial Public Class NumberLed
                                 DrawSeg(g, i, m_LedOffColor)
                             Next
                             '
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             DrawSeg(g, 13, m_LedOffColor)
                             '
                             DrawSeg(g, 14, nOnColor)
@@ -264,7 +264,7 @@ Partial Public Class NumberLed
                                 DrawSeg(g, i, m_LedOffColor)
                             Next
                             '
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             '
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
@@ -298,7 +298,7 @@ Partial Public Class NumberLed
                                 DrawSeg(g, i, m_LedOffColor)
                             Next
                             '
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             '
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
@@ -324,7 +324,7 @@ Partial Public Class NumberLed
                                 DrawSeg(g, i, m_LedOffColor)
                             Next
                             '
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             '
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
@@ -372,7 +372,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 10, nOnColor)
                             DrawSeg(g, 11, nOnColor)
 
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             '
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
@@ -406,7 +406,7 @@ Partial Public Class NumberLed
                                 DrawSeg(g, i, m_LedOffColor)
                             Next
                             '
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             DrawSeg(g, 13, m_LedOffColor)
                             '
                             DrawSeg(g, 14, nOnColor)
@@ -456,7 +456,7 @@ Partial Public Class NumberLed
                         DrawSeg(g, 10, nOnColor)
                         DrawSeg(g, 11, nOnColor)
                         '
-                        DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                        DrawSeg(g, 12, m_LedOffColor)
 
                         DrawSeg(g, 13, m_LedOffColor)
                         DrawSeg(g, 14, m_LedOffColor)
@@ -504,7 +504,7 @@ Partial Public Class NumberLed
                         DrawSeg(g, 10, nOnColor)
                         DrawSeg(g, 11, nOnColor)
                         '
-                        DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                        DrawSeg(g, 12, m_LedOffColor)
                         '
                         DrawSeg(g, 13, m_LedOffColor)
                         DrawSeg(g, 14, m_LedOffColor)
@@ -551,7 +551,7 @@ Partial Public Class NumberLed
                         DrawSeg(g, 10, nOnColor)
                         DrawSeg(g, 11, nOnColor)
                         '
-                        DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                        DrawSeg(g, 12, m_LedOffColor)
                         '
                         DrawSeg(g, 13, m_LedOffColor)
                         DrawSeg(g, 14, m_LedOffColor)
@@ -600,7 +600,7 @@ Partial Public Class NumberLed
                         DrawSeg(g, 10, nOnColor)
                         DrawSeg(g, 11, nOnColor)
                         '
-                        DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                        DrawSeg(g, 12, m_LedOffColor)
                         DrawSeg(g, 13, m_LedOffColor)
                         DrawSeg(g, 14, m_LedOffColor)
                         DrawSeg(g, 15, m_LedOffColor)
@@ -649,7 +649,7 @@ Partial Public Class NumberLed
                         DrawSeg(g, 10, m_LedOffColor)
                         DrawSeg(g, 11, m_LedOffColor)
                         '
-                        DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                        DrawSeg(g, 12, m_LedOffColor)
                         '
                         DrawSeg(g, 13, m_LedOffColor)
                         DrawSeg(g, 14, m_LedOffColor)
@@ -683,7 +683,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, i, nOnColor)
                         Next
                         '
-                        DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                        DrawSeg(g, 12, m_LedOffColor)
                         '
                         DrawSeg(g, 13, m_LedOffColor)
                         DrawSeg(g, 14, m_LedOffColor)
@@ -731,7 +731,7 @@ Partial Public Class NumberLed
                         DrawSeg(g, 10, nOnColor)
                         DrawSeg(g, 11, nOnColor)
                         '
-                        DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                        DrawSeg(g, 12, m_LedOffColor)
                         '
                         DrawSeg(g, 13, m_LedOffColor)
                         DrawSeg(g, 14, m_LedOffColor)
@@ -790,7 +790,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, i, nOnColor)
                         Next
                         '
-                        DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                        DrawSeg(g, 12, m_LedOffColor)
 
                         DrawSeg(g, 13, m_LedOffColor)
                         DrawSeg(g, 14, m_LedOffColor)
@@ -846,7 +846,7 @@ Partial Public Class NumberLed
 
                             DrawSeg(g, 11, nOnColor)
 
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             '
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
@@ -876,7 +876,7 @@ Partial Public Class NumberLed
                                 DrawSeg(g, i, nOnColor)
                             Next
 
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
 
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
@@ -922,7 +922,7 @@ Partial Public Class NumberLed
                                 DrawSeg(g, i, m_LedOffColor)
                             Next
                             '
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             '
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
@@ -949,7 +949,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 10, nOnColor)
                             DrawSeg(g, 11, nOnColor)
                             '
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             '
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
@@ -995,7 +995,7 @@ Partial Public Class NumberLed
                                 DrawSeg(g, i, m_LedOffColor)
                             Next
 
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             '
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
@@ -1022,7 +1022,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 10, nOnColor)
                             DrawSeg(g, 11, nOnColor)
 
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             '
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
@@ -1072,7 +1072,7 @@ Partial Public Class NumberLed
                         DrawSeg(g, 10, nOnColor)
                         DrawSeg(g, 11, nOnColor)
 
-                        DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                        DrawSeg(g, 12, m_LedOffColor)
                         '
                         DrawSeg(g, 13, m_LedOffColor)
                         DrawSeg(g, 14, m_LedOffColor)
@@ -1127,7 +1127,7 @@ Partial Public Class NumberLed
                         DrawSeg(g, 10, nOnColor)
                         DrawSeg(g, 11, nOnColor)
                         '
-                        DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                        DrawSeg(g, 12, m_LedOffColor)
                         '
                         DrawSeg(g, 13, m_LedOffColor)
                         DrawSeg(g, 14, m_LedOffColor)
@@ -1174,7 +1174,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 10, m_LedOffColor)
 
                             DrawSeg(g, 11, nOnColor)
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             '
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
@@ -1204,7 +1204,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 10, nOnColor)
                             DrawSeg(g, 11, nOnColor)
 
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             '
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
@@ -1263,7 +1263,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 10, nOnColor)
                             DrawSeg(g, 11, nOnColor)
 
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
 
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
@@ -1295,7 +1295,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 10, nOnColor)
                             DrawSeg(g, 11, nOnColor)
 
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
 
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
@@ -1323,7 +1323,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 9, m_LedOffColor)
                             DrawSeg(g, 10, nOnColor)
                             DrawSeg(g, 11, m_LedOffColor)
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             '
                             DrawSeg(g, 13, nOnColor)
                             DrawSeg(g, 14, nOnColor)
@@ -1336,7 +1336,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 14, nOnColor)
                         End If
                     Else
-                        ' Only "X" and "x" reach this branch. They light m_def_OutLineWidth and 13
+                        ' Only "X" and "x" reach this branch. They light 12 and 13
                         ' to 15 and leave 0 to 11 unlit.
                         If nFlag = False Then
                             DrawSeg(g, 0, m_LedOffColor)
@@ -1352,7 +1352,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 10, m_LedOffColor)
                             DrawSeg(g, 11, m_LedOffColor)
 
-                            DrawSeg(g, m_def_OutLineWidth, nOnColor)
+                            DrawSeg(g, 12, nOnColor)
 
                             DrawSeg(g, 13, nOnColor)
                             DrawSeg(g, 14, nOnColor)
@@ -1360,7 +1360,7 @@ Partial Public Class NumberLed
 
                         Else
 
-                            DrawSeg(g, m_def_OutLineWidth, nOnColor)
+                            DrawSeg(g, 12, nOnColor)
                             '
                             DrawSeg(g, 13, nOnColor)
                             DrawSeg(g, 14, nOnColor)
@@ -1403,7 +1403,7 @@ Partial Public Class NumberLed
 
                         DrawSeg(g, 11, m_LedOffColor)
 
-                        DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                        DrawSeg(g, 12, m_LedOffColor)
                         '
                         DrawSeg(g, 13, m_LedOffColor)
                         DrawSeg(g, 14, m_LedOffColor)
@@ -1449,7 +1449,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 9, m_LedOffColor)
                             DrawSeg(g, 10, m_LedOffColor)
                             DrawSeg(g, 11, m_LedOffColor)
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
                             DrawSeg(g, 15, m_LedOffColor)
@@ -1475,7 +1475,7 @@ Partial Public Class NumberLed
 
                             DrawSeg(g, 10, m_LedOffColor)
                             DrawSeg(g, 11, m_LedOffColor)
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
                             DrawSeg(g, 15, m_LedOffColor)
@@ -1504,7 +1504,7 @@ Partial Public Class NumberLed
                     End If
                 Else
                     If nAlpha = "M" Then
-                        ' "M" lights 1, 2, 5, 6, m_def_OutLineWidth and 14.
+                        ' "M" lights 1, 2, 5, 6, 12 and 14.
                         If nFlag = False Then
                             DrawSeg(g, 0, m_LedOffColor)
                             DrawSeg(g, 1, nOnColor)
@@ -1518,7 +1518,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 9, m_LedOffColor)
                             DrawSeg(g, 10, m_LedOffColor)
                             DrawSeg(g, 11, m_LedOffColor)
-                            DrawSeg(g, m_def_OutLineWidth, nOnColor)
+                            DrawSeg(g, 12, nOnColor)
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, nOnColor)
                             DrawSeg(g, 15, m_LedOffColor)
@@ -1527,7 +1527,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 2, nOnColor)
                             DrawSeg(g, 5, nOnColor)
                             DrawSeg(g, 6, nOnColor)
-                            DrawSeg(g, m_def_OutLineWidth, nOnColor)
+                            DrawSeg(g, 12, nOnColor)
                             DrawSeg(g, 14, nOnColor)
                         End If
                     ElseIf nAlpha = "m" Then
@@ -1552,7 +1552,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 10, nOnColor)
                             '
                             DrawSeg(g, 11, nOnColor)
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             '
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
@@ -1567,7 +1567,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 11, nOnColor)
                         End If
                     ElseIf nAlpha = "N" Then
-                        ' "N" lights 1, 2, 5, 6, m_def_OutLineWidth and 13, which is "M" with 13
+                        ' "N" lights 1, 2, 5, 6, 12 and 13, which is "M" with 13
                         ' in place of 14.
                         If nFlag = False Then
                             DrawSeg(g, 0, m_LedOffColor)
@@ -1582,7 +1582,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 9, m_LedOffColor)
                             DrawSeg(g, 10, m_LedOffColor)
                             DrawSeg(g, 11, m_LedOffColor)
-                            DrawSeg(g, m_def_OutLineWidth, nOnColor)
+                            DrawSeg(g, 12, nOnColor)
                             DrawSeg(g, 13, nOnColor)
                             DrawSeg(g, 14, m_LedOffColor)
                             DrawSeg(g, 15, m_LedOffColor)
@@ -1591,7 +1591,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 2, nOnColor)
                             DrawSeg(g, 5, nOnColor)
                             DrawSeg(g, 6, nOnColor)
-                            DrawSeg(g, m_def_OutLineWidth, nOnColor)
+                            DrawSeg(g, 12, nOnColor)
                             DrawSeg(g, 13, nOnColor)
                         End If
                     Else
@@ -1609,7 +1609,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 9, m_LedOffColor)
                             DrawSeg(g, 10, nOnColor)
                             DrawSeg(g, 11, nOnColor)
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
                             DrawSeg(g, 15, m_LedOffColor)
@@ -1661,7 +1661,7 @@ Partial Public Class NumberLed
                         DrawSeg(g, 10, nOnColor)
                         DrawSeg(g, 11, nOnColor)
 
-                        DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                        DrawSeg(g, 12, m_LedOffColor)
 
                         DrawSeg(g, 13, m_LedOffColor)
                         DrawSeg(g, 14, m_LedOffColor)
@@ -1709,7 +1709,7 @@ Partial Public Class NumberLed
                         DrawSeg(g, 10, m_LedOffColor)
                         DrawSeg(g, 11, m_LedOffColor)
                         '
-                        DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                        DrawSeg(g, 12, m_LedOffColor)
                         '
                         DrawSeg(g, 13, nOnColor)
                         DrawSeg(g, 14, m_LedOffColor)
@@ -1758,7 +1758,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 10, nOnColor)
                             DrawSeg(g, 11, nOnColor)
 
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
 
                             DrawSeg(g, 13, nOnColor)
                             DrawSeg(g, 14, m_LedOffColor)
@@ -1790,7 +1790,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 9, m_LedOffColor)
                             DrawSeg(g, 10, nOnColor)
                             DrawSeg(g, 11, nOnColor)
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
                             DrawSeg(g, 15, m_LedOffColor)
@@ -1837,7 +1837,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 10, m_LedOffColor)
                             DrawSeg(g, 11, m_LedOffColor)
                             '
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
                             DrawSeg(g, 15, m_LedOffColor)
@@ -1866,7 +1866,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 9, nOnColor)
                             DrawSeg(g, 10, nOnColor)
                             DrawSeg(g, 11, nOnColor)
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
                             DrawSeg(g, 15, m_LedOffColor)
@@ -1916,7 +1916,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 10, m_LedOffColor)
                             DrawSeg(g, 11, m_LedOffColor)
 
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
 
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
@@ -1945,7 +1945,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 10, m_LedOffColor)
                             DrawSeg(g, 11, m_LedOffColor)
 
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
 
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
@@ -1971,7 +1971,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 9, m_LedOffColor)
                             DrawSeg(g, 10, m_LedOffColor)
                             DrawSeg(g, 11, m_LedOffColor)
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, nOnColor)
                             '
@@ -1998,7 +1998,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 9, m_LedOffColor)
                             DrawSeg(g, 10, m_LedOffColor)
                             DrawSeg(g, 11, m_LedOffColor)
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
                             DrawSeg(g, 15, nOnColor)
@@ -2021,7 +2021,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 9, m_LedOffColor)
                             DrawSeg(g, 10, m_LedOffColor)
                             DrawSeg(g, 11, m_LedOffColor)
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             DrawSeg(g, 13, nOnColor)
                             DrawSeg(g, 14, m_LedOffColor)
                             DrawSeg(g, 15, nOnColor)
@@ -2048,7 +2048,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 9, nOnColor)
                             DrawSeg(g, 10, m_LedOffColor)
                             DrawSeg(g, 11, m_LedOffColor)
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
                             DrawSeg(g, 15, m_LedOffColor)
@@ -2087,7 +2087,7 @@ Partial Public Class NumberLed
                     End If
                 Else
                     If nAlpha = "Y" Then
-                        ' "Y" lights 9, m_def_OutLineWidth and 14.
+                        ' "Y" lights 9, 12 and 14.
                         If nFlag = False Then
                             DrawSeg(g, 0, m_LedOffColor)
                             DrawSeg(g, 1, m_LedOffColor)
@@ -2103,13 +2103,13 @@ Partial Public Class NumberLed
                             DrawSeg(g, 9, nOnColor)
                             DrawSeg(g, 10, m_LedOffColor)
                             DrawSeg(g, 11, m_LedOffColor)
-                            DrawSeg(g, m_def_OutLineWidth, nOnColor)
+                            DrawSeg(g, 12, nOnColor)
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, nOnColor)
                             DrawSeg(g, 15, m_LedOffColor)
                         Else
                             DrawSeg(g, 9, nOnColor)
-                            DrawSeg(g, m_def_OutLineWidth, nOnColor)
+                            DrawSeg(g, 12, nOnColor)
                             DrawSeg(g, 14, nOnColor)
                         End If
                     Else
@@ -2127,7 +2127,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, 9, m_LedOffColor)
                             DrawSeg(g, 10, nOnColor)
                             DrawSeg(g, 11, nOnColor)
-                            DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                            DrawSeg(g, 12, m_LedOffColor)
                             DrawSeg(g, 13, m_LedOffColor)
                             DrawSeg(g, 14, m_LedOffColor)
                             DrawSeg(g, 15, m_LedOffColor)
@@ -2143,8 +2143,8 @@ Partial Public Class NumberLed
                     End If
                 End If
 
-            ' "*" is drawn only on a sixteen-segment LED, lighting 8 to 11, m_def_OutLineWidth and
-            ' 13 to 15. On other types nothing is drawn but 1 is still returned. The same holds
+            ' "*" is drawn only on a sixteen-segment LED, lighting 8 to 15. On
+            ' other types nothing is drawn but 1 is still returned. The same holds
             ' for every symbol case from here to Case Else.
             Case "*"
                 If m_LedType = NumberLed_Types.Alarm Then
@@ -2157,7 +2157,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, i, nOnColor)
                         Next
                         '
-                        DrawSeg(g, m_def_OutLineWidth, nOnColor)
+                        DrawSeg(g, 12, nOnColor)
                         DrawSeg(g, 13, nOnColor)
                         DrawSeg(g, 14, nOnColor)
                         DrawSeg(g, 15, nOnColor)
@@ -2166,7 +2166,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, i, nOnColor)
                         Next
 
-                        DrawSeg(g, m_def_OutLineWidth, nOnColor)
+                        DrawSeg(g, 12, nOnColor)
                         DrawSeg(g, 13, nOnColor)
                         DrawSeg(g, 14, nOnColor)
                         DrawSeg(g, 15, nOnColor)
@@ -2185,7 +2185,7 @@ Partial Public Class NumberLed
                         '
                         DrawSeg(g, 10, m_LedOffColor)
                         DrawSeg(g, 11, m_LedOffColor)
-                        DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                        DrawSeg(g, 12, m_LedOffColor)
                         DrawSeg(g, 13, m_LedOffColor)
                         DrawSeg(g, 14, m_LedOffColor)
                         DrawSeg(g, 15, m_LedOffColor)
@@ -2210,7 +2210,7 @@ Partial Public Class NumberLed
                         DrawSeg(g, 9, nOnColor)
                         DrawSeg(g, 10, m_LedOffColor)
                         DrawSeg(g, 11, nOnColor)
-                        DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                        DrawSeg(g, 12, m_LedOffColor)
                         DrawSeg(g, 13, m_LedOffColor)
                         DrawSeg(g, 14, m_LedOffColor)
                         DrawSeg(g, 15, m_LedOffColor)
@@ -2232,7 +2232,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, i, m_LedOffColor)
                         Next
                         '
-                        DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                        DrawSeg(g, 12, m_LedOffColor)
                         DrawSeg(g, 13, m_LedOffColor)
                         '
                         DrawSeg(g, 14, nOnColor)
@@ -2242,7 +2242,7 @@ Partial Public Class NumberLed
                         DrawSeg(g, 15, nOnColor)
                     End If
                 End If
-            ' With nFlag True, "\" lights m_def_OutLineWidth and 13.
+            ' With nFlag True, "\" lights 12 and 13.
             Case "\"
                 If m_LedType = NumberLed_Types.Alarm Then
                     If nFlag = False Then
@@ -2252,16 +2252,16 @@ Partial Public Class NumberLed
                             DrawSeg(g, i, m_LedOffColor)
                         Next
                         '
-                        DrawSeg(g, m_def_OutLineWidth, nOnColor)
+                        DrawSeg(g, 12, nOnColor)
                         DrawSeg(g, 13, nOnColor)
                         DrawSeg(g, 14, m_LedOffColor)
                         DrawSeg(g, 15, m_LedOffColor)
                     Else
-                        DrawSeg(g, m_def_OutLineWidth, nOnColor)
+                        DrawSeg(g, 12, nOnColor)
                         DrawSeg(g, 13, nOnColor)
                     End If
                 End If
-            ' With nFlag True, ">" lights m_def_OutLineWidth and 15.
+            ' With nFlag True, ">" lights 12 and 15.
             Case ">"
                 If m_LedType = NumberLed_Types.Alarm Then
                     If nFlag = False Then
@@ -2271,12 +2271,12 @@ Partial Public Class NumberLed
                             DrawSeg(g, i, m_LedOffColor)
                         Next
 
-                        DrawSeg(g, m_def_OutLineWidth, nOnColor)
+                        DrawSeg(g, 12, nOnColor)
                         DrawSeg(g, 13, m_LedOffColor)
                         DrawSeg(g, 14, m_LedOffColor)
                         DrawSeg(g, 15, nOnColor)
                     Else
-                        DrawSeg(g, m_def_OutLineWidth, nOnColor)
+                        DrawSeg(g, 12, nOnColor)
                         DrawSeg(g, 15, nOnColor)
                     End If
                 End If
@@ -2290,7 +2290,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, i, m_LedOffColor)
                         Next
 
-                        DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                        DrawSeg(g, 12, m_LedOffColor)
                         DrawSeg(g, 13, nOnColor)
                         DrawSeg(g, 14, nOnColor)
                         DrawSeg(g, 15, m_LedOffColor)
@@ -2319,7 +2319,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, i, nOnColor)
                         Next
 
-                        DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                        DrawSeg(g, 12, m_LedOffColor)
                         DrawSeg(g, 13, m_LedOffColor)
                         DrawSeg(g, 14, m_LedOffColor)
                         DrawSeg(g, 15, m_LedOffColor)
@@ -2348,7 +2348,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, i, m_LedOffColor)
                         Next
                         '
-                        DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                        DrawSeg(g, 12, m_LedOffColor)
                         DrawSeg(g, 13, m_LedOffColor)
                         DrawSeg(g, 14, m_LedOffColor)
                         DrawSeg(g, 15, m_LedOffColor)
@@ -2374,7 +2374,7 @@ Partial Public Class NumberLed
                             DrawSeg(g, i, m_LedOffColor)
                         Next
                         '
-                        DrawSeg(g, m_def_OutLineWidth, m_LedOffColor)
+                        DrawSeg(g, 12, m_LedOffColor)
                         DrawSeg(g, 13, m_LedOffColor)
                         DrawSeg(g, 14, m_LedOffColor)
                         DrawSeg(g, 15, m_LedOffColor)

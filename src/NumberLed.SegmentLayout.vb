@@ -386,17 +386,17 @@ Partial Public Class NumberLed
 
             'Inside Line
             'First Line 
-            mi_Segs(m_def_OutLineWidth).Pt(0).X = mi_Segs(0).Pt(1).X
-            mi_Segs(m_def_OutLineWidth).Pt(0).Y = mi_Segs(1).Pt(3).Y
-            mi_Segs(m_def_OutLineWidth).Pt(2).X = mi_Segs(0).Pt(3).X - delta - 1
-            mi_Segs(m_def_OutLineWidth).Pt(2).Y = mi_Segs(1).Pt(5).Y - delta - 1
+            mi_Segs(12).Pt(0).X = mi_Segs(0).Pt(1).X
+            mi_Segs(12).Pt(0).Y = mi_Segs(1).Pt(3).Y
+            mi_Segs(12).Pt(2).X = mi_Segs(0).Pt(3).X - delta - 1
+            mi_Segs(12).Pt(2).Y = mi_Segs(1).Pt(5).Y - delta - 1
 
             Dim dblTan As Double, dblAlpha As Double, dblBeta As Double, dblGama As Double
             Dim dblLineLen As Double, dblLineWidth As Double
             dblLineWidth = m_InSegmentWidth
             ' This is the band width over the diagonal's length. A zero-length diagonal makes it
             ' infinite, and a ratio above 1 makes the Sqrt below NaN; both carry into dblLineLen.
-            dblTan = dblLineWidth / (Math.Sqrt((mi_Segs(m_def_OutLineWidth).Pt(2).X - mi_Segs(m_def_OutLineWidth).Pt(0).X) ^ 2 + (mi_Segs(m_def_OutLineWidth).Pt(2).Y - mi_Segs(m_def_OutLineWidth).Pt(0).Y) ^ 2))
+            dblTan = dblLineWidth / (Math.Sqrt((mi_Segs(12).Pt(2).X - mi_Segs(12).Pt(0).X) ^ 2 + (mi_Segs(12).Pt(2).Y - mi_Segs(12).Pt(0).Y) ^ 2))
             If dblTan = 1 Then
                 dblAlpha = Math.PI / 2
             Else
@@ -405,8 +405,8 @@ Partial Public Class NumberLed
                 dblAlpha = Math.Atan(dblTan / Math.Sqrt(1 - dblTan ^ 2))    'use the inverter tan derivative
             End If
             'Beta
-            If mi_Segs(m_def_OutLineWidth).Pt(2).X <> mi_Segs(m_def_OutLineWidth).Pt(0).X Then
-                dblBeta = Math.PI - Math.Atan((mi_Segs(m_def_OutLineWidth).Pt(2).Y - mi_Segs(m_def_OutLineWidth).Pt(0).Y) / (mi_Segs(m_def_OutLineWidth).Pt(2).X - mi_Segs(m_def_OutLineWidth).Pt(0).X))
+            If mi_Segs(12).Pt(2).X <> mi_Segs(12).Pt(0).X Then
+                dblBeta = Math.PI - Math.Atan((mi_Segs(12).Pt(2).Y - mi_Segs(12).Pt(0).Y) / (mi_Segs(12).Pt(2).X - mi_Segs(12).Pt(0).X))
             Else   'vertical
                 dblBeta = Math.PI / 2
             End If
@@ -415,17 +415,17 @@ Partial Public Class NumberLed
             dblGama = 0 - (Math.PI / 2 - dblBeta - dblAlpha)
             dblLineLen = m_InSegmentWidth / Math.Sin(dblGama)
 
-            mi_Segs(m_def_OutLineWidth).Pt(1).X = mi_Segs(m_def_OutLineWidth).Pt(0).X
-            mi_Segs(m_def_OutLineWidth).Pt(1).Y = mi_Segs(m_def_OutLineWidth).Pt(0).Y + dblLineLen
-            mi_Segs(m_def_OutLineWidth).Pt(3).X = mi_Segs(m_def_OutLineWidth).Pt(2).X
-            mi_Segs(m_def_OutLineWidth).Pt(3).Y = mi_Segs(m_def_OutLineWidth).Pt(2).Y - dblLineLen
-            mi_Segs(m_def_OutLineWidth).Pt(4).X = mi_Segs(m_def_OutLineWidth).Pt(0).X
-            mi_Segs(m_def_OutLineWidth).Pt(4).Y = mi_Segs(m_def_OutLineWidth).Pt(0).Y
-            mi_Segs(m_def_OutLineWidth).Pt(5).X = mi_Segs(m_def_OutLineWidth).Pt(0).X
-            mi_Segs(m_def_OutLineWidth).Pt(5).Y = mi_Segs(m_def_OutLineWidth).Pt(0).Y
+            mi_Segs(12).Pt(1).X = mi_Segs(12).Pt(0).X
+            mi_Segs(12).Pt(1).Y = mi_Segs(12).Pt(0).Y + dblLineLen
+            mi_Segs(12).Pt(3).X = mi_Segs(12).Pt(2).X
+            mi_Segs(12).Pt(3).Y = mi_Segs(12).Pt(2).Y - dblLineLen
+            mi_Segs(12).Pt(4).X = mi_Segs(12).Pt(0).X
+            mi_Segs(12).Pt(4).Y = mi_Segs(12).Pt(0).Y
+            mi_Segs(12).Pt(5).X = mi_Segs(12).Pt(0).X
+            mi_Segs(12).Pt(5).Y = mi_Segs(12).Pt(0).Y
 
             'Move it down right
-            mi_Segs(13) = ParallelSeg(mi_Segs(m_def_OutLineWidth), (mi_Segs(7).Pt(1).X - delta) - mi_Segs(m_def_OutLineWidth).Pt(0).X + 1, (mi_Segs(1).Pt(0).Y + delta) + (lngLedHeight + lngSep) - mi_Segs(m_def_OutLineWidth).Pt(0).Y + 1)
+            mi_Segs(13) = ParallelSeg(mi_Segs(12), (mi_Segs(7).Pt(1).X - delta) - mi_Segs(12).Pt(0).X + 1, (mi_Segs(1).Pt(0).Y + delta) + (lngLedHeight + lngSep) - mi_Segs(12).Pt(0).Y + 1)
 
 
             'Second line 
@@ -487,21 +487,21 @@ Partial Public Class NumberLed
 
 
                 'Inside First Line             
-                mi_Segs(m_def_OutLineWidth).Pt(0).X = mi_Segs(1).Pt(3).X + 0.5 * lngSep
-                mi_Segs(m_def_OutLineWidth).Pt(0).Y = mi_Segs(1).Pt(3).Y
-                mi_Segs(m_def_OutLineWidth).Pt(2).X = mi_Segs(8).Pt(2).X - 0.5 * lngSep
-                mi_Segs(m_def_OutLineWidth).Pt(2).Y = mi_Segs(8).Pt(2).Y
+                mi_Segs(12).Pt(0).X = mi_Segs(1).Pt(3).X + 0.5 * lngSep
+                mi_Segs(12).Pt(0).Y = mi_Segs(1).Pt(3).Y
+                mi_Segs(12).Pt(2).X = mi_Segs(8).Pt(2).X - 0.5 * lngSep
+                mi_Segs(12).Pt(2).Y = mi_Segs(8).Pt(2).Y
 
                 dblLineWidth = m_InSegmentWidth
-                dblTan = dblLineWidth / (Math.Sqrt((mi_Segs(m_def_OutLineWidth).Pt(2).X - mi_Segs(m_def_OutLineWidth).Pt(0).X) ^ 2 + (mi_Segs(m_def_OutLineWidth).Pt(2).Y - mi_Segs(m_def_OutLineWidth).Pt(0).Y) ^ 2))
+                dblTan = dblLineWidth / (Math.Sqrt((mi_Segs(12).Pt(2).X - mi_Segs(12).Pt(0).X) ^ 2 + (mi_Segs(12).Pt(2).Y - mi_Segs(12).Pt(0).Y) ^ 2))
                 If dblTan = 1 Then
                     dblAlpha = Math.PI / 2
                 Else
                     dblAlpha = Math.Atan(dblTan / Math.Sqrt(1 - dblTan ^ 2))    'use the inverter tan derivative
                 End If
                 'Beta
-                If mi_Segs(m_def_OutLineWidth).Pt(2).X <> mi_Segs(m_def_OutLineWidth).Pt(0).X Then
-                    dblBeta = Math.PI - Math.Atan((mi_Segs(m_def_OutLineWidth).Pt(2).Y - mi_Segs(m_def_OutLineWidth).Pt(0).Y) / (mi_Segs(m_def_OutLineWidth).Pt(2).X - mi_Segs(m_def_OutLineWidth).Pt(0).X))
+                If mi_Segs(12).Pt(2).X <> mi_Segs(12).Pt(0).X Then
+                    dblBeta = Math.PI - Math.Atan((mi_Segs(12).Pt(2).Y - mi_Segs(12).Pt(0).Y) / (mi_Segs(12).Pt(2).X - mi_Segs(12).Pt(0).X))
                 Else   'vertical
                     dblBeta = Math.PI / 2
                 End If
@@ -514,17 +514,17 @@ Partial Public Class NumberLed
                 dblDeltaX = (dblLineLen * Math.Cos(m_ItalicAngle / 180 * Math.PI))
                 dblDeltaY = (dblLineLen * Math.Sin(m_ItalicAngle / 180 * Math.PI))
 
-                mi_Segs(m_def_OutLineWidth).Pt(1).X = mi_Segs(m_def_OutLineWidth).Pt(0).X - dblDeltaX
-                mi_Segs(m_def_OutLineWidth).Pt(1).Y = mi_Segs(m_def_OutLineWidth).Pt(0).Y + dblDeltaY
-                mi_Segs(m_def_OutLineWidth).Pt(3).X = mi_Segs(m_def_OutLineWidth).Pt(2).X + dblDeltaX
-                mi_Segs(m_def_OutLineWidth).Pt(3).Y = mi_Segs(m_def_OutLineWidth).Pt(2).Y - dblDeltaY
-                mi_Segs(m_def_OutLineWidth).Pt(4).X = mi_Segs(m_def_OutLineWidth).Pt(0).X
-                mi_Segs(m_def_OutLineWidth).Pt(4).Y = mi_Segs(m_def_OutLineWidth).Pt(0).Y
-                mi_Segs(m_def_OutLineWidth).Pt(5).X = mi_Segs(m_def_OutLineWidth).Pt(0).X
-                mi_Segs(m_def_OutLineWidth).Pt(5).Y = mi_Segs(m_def_OutLineWidth).Pt(0).Y
+                mi_Segs(12).Pt(1).X = mi_Segs(12).Pt(0).X - dblDeltaX
+                mi_Segs(12).Pt(1).Y = mi_Segs(12).Pt(0).Y + dblDeltaY
+                mi_Segs(12).Pt(3).X = mi_Segs(12).Pt(2).X + dblDeltaX
+                mi_Segs(12).Pt(3).Y = mi_Segs(12).Pt(2).Y - dblDeltaY
+                mi_Segs(12).Pt(4).X = mi_Segs(12).Pt(0).X
+                mi_Segs(12).Pt(4).Y = mi_Segs(12).Pt(0).Y
+                mi_Segs(12).Pt(5).X = mi_Segs(12).Pt(0).X
+                mi_Segs(12).Pt(5).Y = mi_Segs(12).Pt(0).Y
 
                 'Move it down right
-                mi_Segs(13) = ParallelSeg(mi_Segs(m_def_OutLineWidth), mi_Segs(9).Pt(5).X + 0.5 * lngSep - mi_Segs(m_def_OutLineWidth).Pt(0).X, mi_Segs(9).Pt(5).Y - mi_Segs(m_def_OutLineWidth).Pt(0).Y)
+                mi_Segs(13) = ParallelSeg(mi_Segs(12), mi_Segs(9).Pt(5).X + 0.5 * lngSep - mi_Segs(12).Pt(0).X, mi_Segs(9).Pt(5).Y - mi_Segs(12).Pt(0).Y)
 
 
                 'Second line 
