@@ -29,9 +29,9 @@ Partial Public Class NumberLed
 
     aBr = New SolidBrush(nSegColor)
 
-    ' Outside style 2, any segment number above 6 draws the plus segment instead of indexing
+    ' Outside Alarm, any segment number above 6 draws the plus segment instead of indexing
     ' mi_Segs.
-    If Me.m_LedType <> 2 Then
+    If Me.m_LedType <> NumberLed_Types.Alarm Then
       If nSegment <= 6 Then
         g.DrawPolygon(aP, mi_Segs(nSegment).Pt)
         g.FillPolygon(aBr, mi_Segs(nSegment).Pt)
@@ -40,7 +40,7 @@ Partial Public Class NumberLed
         g.FillPolygon(aBr, mi_PlusSeg.Pt)
       End If
     Else
-      ' Style 2 indexes mi_Segs for every segment number, so nSegment must lie within the bounds
+      ' Alarm indexes mi_Segs for every segment number, so nSegment must lie within the bounds
       ' of mi_Segs here.
       g.DrawPolygon(aP, mi_Segs(nSegment).Pt)
       g.FillPolygon(aBr, mi_Segs(nSegment).Pt)

@@ -111,7 +111,7 @@ Partial Public Class NumberLed
             nYOffset = m_DecimalYOffset
         End If
 
-        If m_LedType = 0 Then
+        If m_LedType = NumberLed_Types.Normal Then
             ' The dot is centred in the gap after digit nColonIndex. For example, Right 100, gap
             ' 12 and size 4 give 100 + 6 - 2 = 104.
             nStart = CInt(Me.mi_Leds(nColonIndex).rc.Right + nStart / 2 - rcDecimalSize / 2 + nXOffset)

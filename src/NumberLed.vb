@@ -107,7 +107,7 @@ Partial Public Class NumberLed
 
     Const m_def_BackTransparent = False
     Dim m_BackTransparent As Boolean
-    <ComponentModel.DefaultValue(False)> Public Property BackTransparent() As Boolean
+    <ComponentModel.DefaultValue(m_def_BackTransparent)> Public Property BackTransparent() As Boolean
         Get
             Return m_BackTransparent
         End Get
@@ -125,7 +125,7 @@ Partial Public Class NumberLed
 
     Const m_def_GraphicSmooth = 2
     Dim m_GraphicSmooth As Integer
-    <ComponentModel.DefaultValue(2)> Public Property GraphicSmooth() As Integer
+    <ComponentModel.DefaultValue(m_def_GraphicSmooth)> Public Property GraphicSmooth() As Integer
         Get
             Return m_GraphicSmooth
         End Get
@@ -141,7 +141,7 @@ Partial Public Class NumberLed
 
     Const m_def_Effect = 0
     Dim m_Effect As Integer
-    <ComponentModel.DefaultValue(0)> Public Property Effect() As Integer
+    <ComponentModel.DefaultValue(m_def_Effect)> Public Property Effect() As Integer
         Get
             Return m_Effect
         End Get
@@ -155,7 +155,7 @@ Partial Public Class NumberLed
 
     Const m_def_AutoRedraw = True
     Dim m_AutoRedraw As Boolean
-    <ComponentModel.DefaultValue(True)> Public Property AutoRedraw() As Boolean
+    <ComponentModel.DefaultValue(m_def_AutoRedraw)> Public Property AutoRedraw() As Boolean
         Get
             Return m_AutoRedraw
         End Get
@@ -170,7 +170,7 @@ Partial Public Class NumberLed
 
     Const m_def_BorderGradientMode = 4
     Dim m_BorderGradientMode As Integer
-    <ComponentModel.DefaultValue(4)> Public Property BorderGradientMode() As Integer
+    <ComponentModel.DefaultValue(m_def_BorderGradientMode)> Public Property BorderGradientMode() As Integer
         Get
             Return m_BorderGradientMode
         End Get
@@ -184,7 +184,7 @@ Partial Public Class NumberLed
 
     Const m_def_BorderShape = 0
     Dim m_BorderShape As Integer
-    <ComponentModel.DefaultValue(0)> Public Property BorderShape() As Integer
+    <ComponentModel.DefaultValue(m_def_BorderShape)> Public Property BorderShape() As Integer
         Get
             Return m_BorderShape
         End Get
@@ -198,7 +198,7 @@ Partial Public Class NumberLed
 
     Const m_def_BorderMode = 2
     Dim m_BorderMode As Integer
-    <ComponentModel.DefaultValue(2)> Public Property BorderMode() As Integer
+    <ComponentModel.DefaultValue(m_def_BorderMode)> Public Property BorderMode() As Integer
         Get
             Return m_BorderMode
         End Get
@@ -254,7 +254,7 @@ Partial Public Class NumberLed
 
     Const m_def_BorderWidth = 0
     Dim m_BorderWidth As Integer
-    <ComponentModel.DefaultValue(0)> Public Property BorderWidth() As Integer
+    <ComponentModel.DefaultValue(m_def_BorderWidth)> Public Property BorderWidth() As Integer
         Get
             Return m_BorderWidth
         End Get
@@ -268,7 +268,7 @@ Partial Public Class NumberLed
 
     Const m_def_OutLineStyle = 1
     Dim m_OutLineStyle As Integer
-    <ComponentModel.DefaultValue(1)> Public Property OutLineStyle() As Integer
+    <ComponentModel.DefaultValue(m_def_OutLineStyle)> Public Property OutLineStyle() As Integer
         Get
             Return m_OutLineStyle
         End Get
@@ -282,7 +282,7 @@ Partial Public Class NumberLed
 
     Const m_def_InLineStyle = 2
     Dim m_InLineStyle As Integer
-    <ComponentModel.DefaultValue(2)> Public Property InLineStyle() As Integer
+    <ComponentModel.DefaultValue(m_def_InLineStyle)> Public Property InLineStyle() As Integer
         Get
             Return Me.m_InLineStyle
         End Get
@@ -296,7 +296,7 @@ Partial Public Class NumberLed
 
     Const m_def_OutLineWidth = 12
     Dim m_OutLineWidth As Integer
-    <ComponentModel.DefaultValue(12)> Public Property OutLineWidth() As Integer
+    <ComponentModel.DefaultValue(m_def_OutLineWidth)> Public Property OutLineWidth() As Integer
         Get
             Return m_OutLineWidth
         End Get
@@ -310,7 +310,7 @@ Partial Public Class NumberLed
 
     Const m_def_InLineWidth = 8
     Dim m_InLineWidth As Integer
-    <ComponentModel.DefaultValue(8)> Public Property InLineWidth() As Integer
+    <ComponentModel.DefaultValue(m_def_InLineWidth)> Public Property InLineWidth() As Integer
         Get
             Return m_InLineWidth
         End Get
@@ -409,7 +409,7 @@ Partial Public Class NumberLed
 
     Const m_def_BackGradientMode = 4
     Dim m_BackGradientMode As Integer
-    <ComponentModel.DefaultValue(4)> Public Property BackGradientMode() As Integer
+    <ComponentModel.DefaultValue(m_def_BackGradientMode)> Public Property BackGradientMode() As Integer
         Get
             Return m_BackGradientMode
         End Get
@@ -772,7 +772,7 @@ Partial Public Class NumberLed
         Me.SetStyle(ControlStyles.SupportsTransparentBackColor, True)
         Me.UpdateStyles()
 
-        m_BackTransparent = False
+        m_BackTransparent = m_def_BackTransparent
         If (m_BackTransparent) Then
             Me.BackColor = Color.Transparent
         Else
@@ -780,25 +780,25 @@ Partial Public Class NumberLed
         End If
         ' These start values must match the DefaultValue attributes. The designer compares
         ' against those attributes to decide what to serialize and what Reset restores.
-        m_AutoRedraw = True
-        m_BorderWidth = 0
+        m_AutoRedraw = m_def_AutoRedraw
+        m_BorderWidth = m_def_BorderWidth
         m_BorderColor = m_def_BorderColor
         m_BorderLight = m_def_BorderLight
         m_BorderShadow = m_def_BorderShadow
-        m_InLineWidth = 8
-        m_InLineStyle = 2
+        m_InLineWidth = m_def_InLineWidth
+        m_InLineStyle = m_def_InLineStyle
         m_OutLineWidth = m_def_OutLineWidth
-        m_OutLineStyle = 1
-        m_BorderGradientMode = 4
-        m_BorderShape = 0
-        m_BorderMode = 2
+        m_OutLineStyle = m_def_OutLineStyle
+        m_BorderGradientMode = m_def_BorderGradientMode
+        m_BorderShape = m_def_BorderShape
+        m_BorderMode = m_def_BorderMode
 
         m_BackFillStartColor = m_def_BackFillStartColor
         m_BackFillEndColor = m_def_BackFillEndColor
-        m_BackGradientMode = 4
+        m_BackGradientMode = m_def_BackGradientMode
 
-        m_GraphicSmooth = 2
-        m_Effect = 0
+        m_GraphicSmooth = m_def_GraphicSmooth
+        m_Effect = m_def_Effect
 
         ' Both buffers take the control size here; OnResize makes them anew at each new size.
         m_Image = New System.Drawing.Bitmap(Me.Width, Me.Height)
