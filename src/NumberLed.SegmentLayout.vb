@@ -25,10 +25,7 @@ Partial Public Class NumberLed
         Dim k As Integer, L As Integer
 
         Dim udtUnitSeg As LEDSEGMENT : udtUnitSeg = New LEDSEGMENT
-        Dim udtTempSeg As LEDSEGMENT : udtTempSeg = New LEDSEGMENT
-        Dim udtVSeg As LEDSEGMENT : udtVSeg = New LEDSEGMENT
         udtUnitSeg.Initialize()
-        udtTempSeg.Initialize()
 
         If m_LedType = NumberLed_Types.Alarm Then
             ' Alarm uses sixteen segments (0 to 15), the other types seven (0 to 6). The final
@@ -125,25 +122,25 @@ Partial Public Class NumberLed
 
             ' An angle of 90 means upright digits, so no slant is applied.
             If m_ItalicAngle <> 90 Then
-                Dim dblDeltaX As Integer, dblDeltaY As Integer
+                Dim lngDeltaX As Integer, lngDeltaY As Integer
                 ' The offset between upper and lower bars is taken along the slant. Because these
                 ' are Integer variables, the values are rounded. Example: 51 at 80 degrees gives
                 ' -8.86, stored as -9, and 50.2, stored as 50.
-                dblDeltaX = 0 - (lngLedHeight + (2 * lngSep)) * Math.Cos(m_ItalicAngle / 180 * Math.PI)
-                dblDeltaY = (lngLedHeight + (2 * lngSep)) * Math.Sin(m_ItalicAngle / 180 * Math.PI)
+                lngDeltaX = 0 - (lngLedHeight + (2 * lngSep)) * Math.Cos(m_ItalicAngle / 180 * Math.PI)
+                lngDeltaY = (lngLedHeight + (2 * lngSep)) * Math.Sin(m_ItalicAngle / 180 * Math.PI)
 
                 ' Segment 1 must be slanted before segment 2 is rebuilt from it; the same holds
                 ' for 5 before 4. The bottom bar moves by twice the offset and the centre bar by
                 ' one.
                 mi_Segs(1) = RotateSeg(mi_Segs(1), m_ItalicAngle - 90)
-                mi_Segs(2) = ParallelSeg(mi_Segs(1), dblDeltaX, dblDeltaY)
-                mi_Segs(3) = ParallelSeg(mi_Segs(3), dblDeltaX * 2, 0)
+                mi_Segs(2) = ParallelSeg(mi_Segs(1), lngDeltaX, lngDeltaY)
+                mi_Segs(3) = ParallelSeg(mi_Segs(3), lngDeltaX * 2, 0)
                 mi_Segs(5) = RotateSeg(mi_Segs(5), m_ItalicAngle - 90)
-                mi_Segs(4) = ParallelSeg(mi_Segs(5), dblDeltaX, dblDeltaY)
-                mi_Segs(6) = ParallelSeg(mi_Segs(6), dblDeltaX, 0)
+                mi_Segs(4) = ParallelSeg(mi_Segs(5), lngDeltaX, lngDeltaY)
+                mi_Segs(6) = ParallelSeg(mi_Segs(6), lngDeltaX, 0)
 
                 mi_PlusSeg = RotateSeg(mi_PlusSeg, m_ItalicAngle - 90)
-                mi_PlusSeg = ParallelSeg(mi_PlusSeg, dblDeltaX / 2, 0)
+                mi_PlusSeg = ParallelSeg(mi_PlusSeg, lngDeltaX / 2, 0)
 
             End If
 
@@ -243,19 +240,19 @@ Partial Public Class NumberLed
             mi_PlusSeg = ParallelSeg(mi_PlusSeg, lngLedWidth / 2, (0 - lngLedWidth) / 2)
 
             If m_ItalicAngle <> 90 Then
-                Dim dblDeltaX As Integer, dblDeltaY As Integer
-                dblDeltaX = 0 - (lngLedHeight + (2 * lngSep)) * Math.Cos(m_ItalicAngle / 180 * Math.PI)
-                dblDeltaY = (lngLedHeight + (2 * lngSep)) * Math.Sin(m_ItalicAngle / 180 * Math.PI)
+                Dim lngDeltaX As Integer, lngDeltaY As Integer
+                lngDeltaX = 0 - (lngLedHeight + (2 * lngSep)) * Math.Cos(m_ItalicAngle / 180 * Math.PI)
+                lngDeltaY = (lngLedHeight + (2 * lngSep)) * Math.Sin(m_ItalicAngle / 180 * Math.PI)
 
                 mi_Segs(1) = RotateSeg(mi_Segs(1), m_ItalicAngle - 90)
-                mi_Segs(2) = ParallelSeg(mi_Segs(1), dblDeltaX, dblDeltaY)
-                mi_Segs(3) = ParallelSeg(mi_Segs(3), dblDeltaX * 2, 0)
+                mi_Segs(2) = ParallelSeg(mi_Segs(1), lngDeltaX, lngDeltaY)
+                mi_Segs(3) = ParallelSeg(mi_Segs(3), lngDeltaX * 2, 0)
                 mi_Segs(5) = RotateSeg(mi_Segs(5), m_ItalicAngle - 90)
-                mi_Segs(4) = ParallelSeg(mi_Segs(5), dblDeltaX, dblDeltaY)
-                mi_Segs(6) = ParallelSeg(mi_Segs(6), dblDeltaX, 0)
+                mi_Segs(4) = ParallelSeg(mi_Segs(5), lngDeltaX, lngDeltaY)
+                mi_Segs(6) = ParallelSeg(mi_Segs(6), lngDeltaX, 0)
 
                 mi_PlusSeg = RotateSeg(mi_PlusSeg, m_ItalicAngle - 90)
-                mi_PlusSeg = ParallelSeg(mi_PlusSeg, dblDeltaX / 2, 0)
+                mi_PlusSeg = ParallelSeg(mi_PlusSeg, lngDeltaX / 2, 0)
             End If
 
         Else
@@ -468,22 +465,22 @@ Partial Public Class NumberLed
             '    Step 3: Adjust the italic angle
 
             If m_ItalicAngle <> 90 Then
-                Dim dblDeltaX As Integer, dblDeltaY As Integer
+                Dim lngDeltaX As Integer, lngDeltaY As Integer
                 ' For Alarm, the offset between upper and lower bars uses 1.207 gaps, matching the
                 ' middle bars' position, not the 2 gaps used by the other types.
-                dblDeltaX = -(lngLedHeight + 1.207 * lngSep) * Math.Cos(m_ItalicAngle / 180 * Math.PI)
-                dblDeltaY = (lngLedHeight + 1.207 * lngSep) * Math.Sin(m_ItalicAngle / 180 * Math.PI)
+                lngDeltaX = -(lngLedHeight + 1.207 * lngSep) * Math.Cos(m_ItalicAngle / 180 * Math.PI)
+                lngDeltaY = (lngLedHeight + 1.207 * lngSep) * Math.Sin(m_ItalicAngle / 180 * Math.PI)
 
                 mi_Segs(1) = RotateSeg(mi_Segs(1), m_ItalicAngle - 90)
-                mi_Segs(2) = ParallelSeg(mi_Segs(1), dblDeltaX, dblDeltaY)
-                mi_Segs(3) = ParallelSeg(mi_Segs(3), dblDeltaX * 2, 0)
-                mi_Segs(4) = ParallelSeg(mi_Segs(4), dblDeltaX * 2, 0)
+                mi_Segs(2) = ParallelSeg(mi_Segs(1), lngDeltaX, lngDeltaY)
+                mi_Segs(3) = ParallelSeg(mi_Segs(3), lngDeltaX * 2, 0)
+                mi_Segs(4) = ParallelSeg(mi_Segs(4), lngDeltaX * 2, 0)
                 mi_Segs(6) = RotateSeg(mi_Segs(6), m_ItalicAngle - 90)
-                mi_Segs(5) = ParallelSeg(mi_Segs(6), dblDeltaX, dblDeltaY)
+                mi_Segs(5) = ParallelSeg(mi_Segs(6), lngDeltaX, lngDeltaY)
                 mi_Segs(8) = RotateSeg(mi_Segs(8), m_ItalicAngle - 90)
-                mi_Segs(9) = ParallelSeg(mi_Segs(8), dblDeltaX, dblDeltaY)
-                mi_Segs(10) = ParallelSeg(mi_Segs(10), dblDeltaX, 0)
-                mi_Segs(11) = ParallelSeg(mi_Segs(11), dblDeltaX, 0)
+                mi_Segs(9) = ParallelSeg(mi_Segs(8), lngDeltaX, lngDeltaY)
+                mi_Segs(10) = ParallelSeg(mi_Segs(10), lngDeltaX, 0)
+                mi_Segs(11) = ParallelSeg(mi_Segs(11), lngDeltaX, 0)
 
 
                 'Inside First Line             
@@ -511,13 +508,13 @@ Partial Public Class NumberLed
                 ' In the slanted case, the end points are displaced along the slant direction, not
                 ' straight down, so the band ends follow the slanted bars. These are also rounded
                 ' to Integer.
-                dblDeltaX = (dblLineLen * Math.Cos(m_ItalicAngle / 180 * Math.PI))
-                dblDeltaY = (dblLineLen * Math.Sin(m_ItalicAngle / 180 * Math.PI))
+                lngDeltaX = (dblLineLen * Math.Cos(m_ItalicAngle / 180 * Math.PI))
+                lngDeltaY = (dblLineLen * Math.Sin(m_ItalicAngle / 180 * Math.PI))
 
-                mi_Segs(12).Pt(1).X = mi_Segs(12).Pt(0).X - dblDeltaX
-                mi_Segs(12).Pt(1).Y = mi_Segs(12).Pt(0).Y + dblDeltaY
-                mi_Segs(12).Pt(3).X = mi_Segs(12).Pt(2).X + dblDeltaX
-                mi_Segs(12).Pt(3).Y = mi_Segs(12).Pt(2).Y - dblDeltaY
+                mi_Segs(12).Pt(1).X = mi_Segs(12).Pt(0).X - lngDeltaX
+                mi_Segs(12).Pt(1).Y = mi_Segs(12).Pt(0).Y + lngDeltaY
+                mi_Segs(12).Pt(3).X = mi_Segs(12).Pt(2).X + lngDeltaX
+                mi_Segs(12).Pt(3).Y = mi_Segs(12).Pt(2).Y - lngDeltaY
                 mi_Segs(12).Pt(4).X = mi_Segs(12).Pt(0).X
                 mi_Segs(12).Pt(4).Y = mi_Segs(12).Pt(0).Y
                 mi_Segs(12).Pt(5).X = mi_Segs(12).Pt(0).X
@@ -549,13 +546,13 @@ Partial Public Class NumberLed
                 dblGama = dblBeta - ((90 - m_ItalicAngle) * Math.PI / 180) + dblAlpha
                 dblLineLen = m_InSegmentWidth / Math.Sin(dblGama)
 
-                dblDeltaX = (dblLineLen * Math.Cos(m_ItalicAngle / 180 * Math.PI))
-                dblDeltaY = (dblLineLen * Math.Sin(m_ItalicAngle / 180 * Math.PI))
+                lngDeltaX = (dblLineLen * Math.Cos(m_ItalicAngle / 180 * Math.PI))
+                lngDeltaY = (dblLineLen * Math.Sin(m_ItalicAngle / 180 * Math.PI))
 
-                mi_Segs(14).Pt(1).X = mi_Segs(14).Pt(0).X - dblDeltaX
-                mi_Segs(14).Pt(1).Y = mi_Segs(14).Pt(0).Y + dblDeltaY
-                mi_Segs(14).Pt(3).X = mi_Segs(14).Pt(2).X + dblDeltaX
-                mi_Segs(14).Pt(3).Y = mi_Segs(14).Pt(2).Y - dblDeltaY
+                mi_Segs(14).Pt(1).X = mi_Segs(14).Pt(0).X - lngDeltaX
+                mi_Segs(14).Pt(1).Y = mi_Segs(14).Pt(0).Y + lngDeltaY
+                mi_Segs(14).Pt(3).X = mi_Segs(14).Pt(2).X + lngDeltaX
+                mi_Segs(14).Pt(3).Y = mi_Segs(14).Pt(2).Y - lngDeltaY
                 mi_Segs(14).Pt(4).X = mi_Segs(14).Pt(0).X
                 mi_Segs(14).Pt(4).Y = mi_Segs(14).Pt(0).Y
                 mi_Segs(14).Pt(5).X = mi_Segs(14).Pt(0).X

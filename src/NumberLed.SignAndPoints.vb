@@ -79,7 +79,7 @@ Partial Public Class NumberLed
 
         Dim brush As SolidBrush
         Dim rc As Rectangle
-        Dim rcDecimalSize As Integer
+        Dim nDecimalSize As Integer
         Dim nStart As Integer
         Dim nStop As Integer
         Dim nTop As Integer
@@ -94,18 +94,18 @@ Partial Public Class NumberLed
         ' In mode 0 the dot size and gap come from the first digit's height and width, and the
         ' user's offsets are ignored. Otherwise the stored size, separation and offsets are used.
         If Me.m_AdjustMode = 0 Then
-            rcDecimalSize = CInt(rc.Height / 10)
-            If rcDecimalSize < 3 Then
-                rcDecimalSize = 3
+            nDecimalSize = CInt(rc.Height / 10)
+            If nDecimalSize < 3 Then
+                nDecimalSize = 3
             End If
             nStart = CInt(rc.Width * 0.4)
             nXOffset = 0
             nYOffset = 0
             ' Automatic mode writes the computed size back to m_DecimalSize, replacing any size
             ' set earlier.
-            m_DecimalSize = rcDecimalSize
+            m_DecimalSize = nDecimalSize
         Else
-            rcDecimalSize = m_DecimalSize
+            nDecimalSize = m_DecimalSize
             nStart = m_LedSeparation
             nXOffset = m_DecimalXOffset
             nYOffset = m_DecimalYOffset
@@ -114,24 +114,24 @@ Partial Public Class NumberLed
         If m_LedType = NumberLed_Types.Normal Then
             ' The dot is centred in the gap after digit nColonIndex. For example, Right 100, gap
             ' 12 and size 4 give 100 + 6 - 2 = 104.
-            nStart = CInt(Me.mi_Leds(nColonIndex).rc.Right + nStart / 2 - rcDecimalSize / 2 + nXOffset)
+            nStart = CInt(Me.mi_Leds(nColonIndex).rc.Right + nStart / 2 - nDecimalSize / 2 + nXOffset)
         Else
-            nStart = CInt(Me.mi_Leds(nColonIndex).rc.Right + nStart / 2 - rcDecimalSize / 2 - Me.mi_Leds(nColonIndex).rc.Width / 20 + nXOffset)
+            nStart = CInt(Me.mi_Leds(nColonIndex).rc.Right + nStart / 2 - nDecimalSize / 2 - Me.mi_Leds(nColonIndex).rc.Width / 20 + nXOffset)
         End If
-        nStop = nStart + rcDecimalSize
+        nStop = nStart + nDecimalSize
 
         If nAlpha = ":" Then
             ' The two colon dots are centred at one third and two thirds of the digit height.
-            nTop = CInt(rc.Top + rc.Height / 3 - rcDecimalSize / 2 + nYOffset)
-            nBottom = nTop + rcDecimalSize
+            nTop = CInt(rc.Top + rc.Height / 3 - nDecimalSize / 2 + nYOffset)
+            nBottom = nTop + nDecimalSize
             If Me.m_DecimalShape = 0 Then
                 g.FillRectangle(brush, nStart, nTop, nStop - nStart + 1, nBottom - nTop + 1)
             Else
                 g.FillEllipse(brush, nStart, nTop, nStop - nStart + 1, nBottom - nTop + 1)
             End If
 
-            nTop = CInt(rc.Top + rc.Height * 2 / 3 - rcDecimalSize / 2 + nYOffset)
-            nBottom = nTop + rcDecimalSize
+            nTop = CInt(rc.Top + rc.Height * 2 / 3 - nDecimalSize / 2 + nYOffset)
+            nBottom = nTop + nDecimalSize
 
             If Me.m_DecimalShape = 0 Then
                 g.FillRectangle(brush, nStart, nTop, nStop - nStart + 1, nBottom - nTop + 1)
@@ -139,8 +139,8 @@ Partial Public Class NumberLed
                 g.FillEllipse(brush, nStart, nTop, nStop - nStart + 1, nBottom - nTop + 1)
             End If
         ElseIf nAlpha = "," Then
-            nTop = CInt(rc.Top + rc.Height - rcDecimalSize / 2 - rc.Height / 10 + nYOffset)
-            nBottom = nTop + rcDecimalSize
+            nTop = CInt(rc.Top + rc.Height - nDecimalSize / 2 - rc.Height / 10 + nYOffset)
+            nBottom = nTop + nDecimalSize
 
             If Me.m_DecimalShape = 0 Then
                 g.FillRectangle(brush, nStart, nTop, nStop - nStart + 1, nBottom - nTop + 1)
@@ -149,23 +149,23 @@ Partial Public Class NumberLed
             End If
 
             Dim nPenWidth As Integer
-            nPenWidth = CInt(rcDecimalSize / 6)
+            nPenWidth = CInt(nDecimalSize / 6)
             If nPenWidth < 2 Then
                 nPenWidth = 2
             End If
             ' The tail thins as the dot shrinks. At the automatic minimum of 3 it is 1 pixel. Only
             ' a custom size below 3 gives 0.
-            If rcDecimalSize < 5 Then
+            If nDecimalSize < 5 Then
                 nPenWidth = 1
             End If
-            If rcDecimalSize < 3 Then
+            If nDecimalSize < 3 Then
                 nPenWidth = 0
             End If
-            g.FillRectangle(brush, nStop - nPenWidth, nBottom, nPenWidth + 1, rcDecimalSize + 1)
-            g.FillRectangle(brush, nStart, nBottom + rcDecimalSize - nPenWidth + 1, nStop - nStart + 1, nPenWidth + 1)
+            g.FillRectangle(brush, nStop - nPenWidth, nBottom, nPenWidth + 1, nDecimalSize + 1)
+            g.FillRectangle(brush, nStart, nBottom + nDecimalSize - nPenWidth + 1, nStop - nStart + 1, nPenWidth + 1)
         Else
-            nTop = CInt(rc.Top + rc.Height - rcDecimalSize / 2 - rc.Height / 10 + nYOffset)
-            nBottom = nTop + rcDecimalSize
+            nTop = CInt(rc.Top + rc.Height - nDecimalSize / 2 - rc.Height / 10 + nYOffset)
+            nBottom = nTop + nDecimalSize
 
             If Me.m_DecimalShape = 0 Then
                 g.FillRectangle(brush, nStart, nTop, nStop - nStart + 1, nBottom - nTop + 1)

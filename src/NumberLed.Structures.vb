@@ -47,17 +47,17 @@ Partial Public Class NumberLed
 
         ' Skipped when the cache bitmap does not exist yet.
         If m_BackTransparent AndAlso (mi_StaticImage IsNot Nothing) Then
-            Dim g_ As Graphics = Graphics.FromImage(mi_StaticImage)
-            Dim Hde_ As IntPtr = e.Graphics.GetHdc()
-            Dim Hdc_ As IntPtr = g_.GetHdc()
+            Dim gCache As Graphics = Graphics.FromImage(mi_StaticImage)
+            Dim hdcPaint As IntPtr = e.Graphics.GetHdc()
+            Dim hdcCache As IntPtr = gCache.GetHdc()
             ' Copies from the paint surface into the cached bitmap, so destination comes
             ' first; the copy covers Width by Height from the top-left corner.
-            BitBlt(Hdc_, 0, 0, Width, Height, Hde_, 0, 0, SRCCOPY)
+            BitBlt(hdcCache, 0, 0, Width, Height, hdcPaint, 0, 0, SRCCOPY)
             ' Each handle must be released before its Graphics is used again or disposed.
-            e.Graphics.ReleaseHdc(Hde_)
-            g_.ReleaseHdc(Hdc_)
-            g_.Dispose()
-            g_ = Nothing
+            e.Graphics.ReleaseHdc(hdcPaint)
+            gCache.ReleaseHdc(hdcCache)
+            gCache.Dispose()
+            gCache = Nothing
         End If
 
     End Sub
