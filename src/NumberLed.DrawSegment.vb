@@ -13,7 +13,7 @@ Partial Public Class NumberLed
 
 
 
-#Region "Class creation and initialiation and destruction"
+#Region "Private functions"
 
   '-----------------------------------------------------------------
   'DrawSeg function

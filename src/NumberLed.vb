@@ -71,8 +71,7 @@ Partial Public Class NumberLed
 
     'Show AboutBox
     Public Sub cstShowAbout()
-        Dim Frm As frmAbout = frmAbout.DefInstance
-        Frm.ShowDialog()
+        frmAbout.DefInstance.ShowDialog()
     End Sub
 
     Public Sub cstRedraw()
@@ -847,22 +846,22 @@ Partial Public Class NumberLed
     ''' </summary>
     Private Sub DrawGraph()
         On Error Resume Next
-        Dim g, GraphTmp As Graphics
+        Dim g, GraphStatic As Graphics
         If (m_Image Is Nothing) Then Exit Sub
         If (mi_StaticImage Is Nothing) Then Exit Sub
-        GraphTmp = Graphics.FromImage(mi_StaticImage)
-        Call SetGraphicSmooth(GraphTmp, True)
+        GraphStatic = Graphics.FromImage(mi_StaticImage)
+        Call SetGraphicSmooth(GraphStatic, True)
         ' With a transparent back colour, the static buffer is not cleared, so the new
         ' background is drawn over its earlier contents.
         If (m_BackTransparent) Then
         Else
-            GraphTmp.Clear(Me.BackColor)
+            GraphStatic.Clear(Me.BackColor)
         End If
-        Call DrawBackground(GraphTmp)
-        If (m_Captions.Count >= 1) Then Call PrintCaption(GraphTmp)
-        Call DrawLedsBack(GraphTmp)
-        GraphTmp.Dispose()
-        GraphTmp = Nothing
+        Call DrawBackground(GraphStatic)
+        If (m_Captions.Count >= 1) Then Call PrintCaption(GraphStatic)
+        Call DrawLedsBack(GraphStatic)
+        GraphStatic.Dispose()
+        GraphStatic = Nothing
 
         g = Graphics.FromImage(m_Image)
         Call SetGraphicSmooth(g, True)
@@ -901,21 +900,20 @@ Partial Public Class NumberLed
     ''' '.' on digit 5, '2' on digit 5, '1' on digit 4, and leaves digits 0 to 3 blank.
     ''' </summary>
     Private Sub DrawLeds(ByVal g As Graphics, ByVal nLedText As String)
-        Dim X, Res, Index As Integer, C As String
-        Dim NTmp As Integer = Len(nLedText)
+        Dim X, Res As Integer, C As String
+        Dim CharPos As Integer = Len(nLedText)
         X = 0
         Do While (X <= m_LEDBitNum - 1)
-            If (NTmp >= 1) Then
-                C = Mid(nLedText, NTmp, 1)
+            If (CharPos >= 1) Then
+                C = Mid(nLedText, CharPos, 1)
                 ' A dot, colon or comma does not use up a digit position. It is drawn on the
                 ' digit of the character to its left, which is the next one drawn, so "12.5"
                 ' shows as three digits with a point.
                 If (C = ".") Or (C = ":") Or (C = ",") Then
-                    Index = m_LEDBitNum - 1 - X
-                    Call DrawColon(g, Index, C)
+                    Call DrawColon(g, m_LEDBitNum - 1 - X, C)
                 Else
                     Res = ShowLED(g, m_LEDBitNum - 1 - X, C, True, m_LedOnColor)
-                    ' The digit index only advances when ShowLED returns 1. NTmp still moves
+                    ' The digit index only advances when ShowLED returns 1. CharPos still moves
                     ' one character left on every pass, so a character that is not accepted is
                     ' skipped without taking a position.
                     If (Res = 1) Then
@@ -934,7 +932,7 @@ Partial Public Class NumberLed
                     X += 1
                 End If
             End If
-            NTmp -= 1
+            CharPos -= 1
         Loop
         ' The sign is drawn only in numeric mode, in the slot that LocateLed keeps free left
         ' of digit 0.
